@@ -1,0 +1,61 @@
+Partial Public Class EFF_form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents p_fixed As System.Windows.Forms.PictureBox
+    Friend WithEvents p_draw As System.Windows.Forms.PictureBox
+    Friend WithEvents lb_A_20 As System.Windows.Forms.Label
+    Friend WithEvents lb_Full_current As System.Windows.Forms.Label
+    Friend WithEvents lb_25_trip_energy As System.Windows.Forms.Label
+    Friend WithEvents lb_kWh_2 As System.Windows.Forms.Label
+    Friend WithEvents lb_75_energy As System.Windows.Forms.Label
+    Friend WithEvents lb_50_energy As System.Windows.Forms.Label
+    Friend WithEvents lb_kWh_4 As System.Windows.Forms.Label
+    Friend WithEvents lb_kWh_3 As System.Windows.Forms.Label
+    Friend WithEvents lb_perc As System.Windows.Forms.Label
+    Friend WithEvents lb_Weight_comp As System.Windows.Forms.Label
+    Friend WithEvents lb_s_99 As System.Windows.Forms.Label
+    Friend WithEvents t_stby_demand As System.Windows.Forms.TextBox
+    Friend WithEvents lb_W_50 As System.Windows.Forms.Label
+    Friend WithEvents lb_stby_demand As System.Windows.Forms.Label
+    Friend WithEvents lb_eff_results As System.Windows.Forms.Label
+    Friend WithEvents t_stby_class As System.Windows.Forms.TextBox
+    Friend WithEvents lb_stby_class As System.Windows.Forms.Label
+    Friend WithEvents lb_usage As System.Windows.Forms.Label
+    Friend WithEvents t_usage As System.Windows.Forms.TextBox
+    Friend WithEvents lb_eff_class As System.Windows.Forms.Label
+    Friend WithEvents lb_Energy_year As System.Windows.Forms.Label
+    Friend WithEvents lb_kWh As System.Windows.Forms.Label
+    Friend WithEvents t_energy_year As System.Windows.Forms.TextBox
+    Friend WithEvents lb_travel_class As System.Windows.Forms.Label
+    Friend WithEvents lb_travel_demand As System.Windows.Forms.Label
+    Friend WithEvents t_travel_class As System.Windows.Forms.TextBox
+    Friend WithEvents lb_spec As System.Windows.Forms.Label
+    Friend WithEvents t_travel_demand As System.Windows.Forms.TextBox
+    Friend WithEvents lb_kWh_1 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents lb_meas_distance As System.Windows.Forms.Label
+    Friend WithEvents lb_m10 As System.Windows.Forms.Label
+    Friend WithEvents lb_date As System.Windows.Forms.Label
+    Friend WithEvents lb_city As System.Windows.Forms.Label
+    Friend WithEvents lb_type As System.Windows.Forms.Label
+    Public WithEvents PrintDoc As System.Drawing.Printing.PrintDocument
+    Friend WithEvents lb_Stby As System.Windows.Forms.Label
+    Public WithEvents t_date As System.Windows.Forms.DateTimePicker
+    Public WithEvents t_model As System.Windows.Forms.TextBox
+    Public WithEvents t_address As System.Windows.Forms.TextBox
+    Public WithEvents t_manufacturer As System.Windows.Forms.TextBox
+    Public WithEvents t_active_op As System.Windows.Forms.TextBox
+    Public WithEvents t_brake_op As System.Windows.Forms.TextBox
+    Public WithEvents t_controller_op As System.Windows.Forms.TextBox
+    Public WithEvents t_door_drives_op As System.Windows.Forms.TextBox
+    Public WithEvents t_light_op As System.Windows.Forms.TextBox
+    Public WithEvents t_stby_losses As System.Windows.Forms.TextBox
+    Public WithEvents t_full_losses As System.Windows.Forms.TextBox
+    Public WithEvents cb_Inv As System.Windows.Forms.ComboBox
+    Public WithEvents t_Shaft_height As System.Windows.Forms.TextBox
+    Public WithEvents t_Lift_Speed As System.Windows.Forms.TextBox
+    Public WithEvents t_Car_Cap As System.Windows.Forms.TextBox
+    Public WithEvents t_trips As System.Windows.Forms.TextBox
+    Public WithEvents t_average_trip As System.Windows.Forms.TextBox
+
+End Class

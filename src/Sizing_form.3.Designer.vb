@@ -1,0 +1,62 @@
+Partial Class Sizing_form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lb_inv_current_needed As System.Windows.Forms.Label
+    Friend WithEvents lb_A_4 As System.Windows.Forms.Label
+    Friend WithEvents lb_RMS_torque As System.Windows.Forms.Label
+    Friend WithEvents lb_Nm_6 As System.Windows.Forms.Label
+    Friend WithEvents lb_torque_dr As System.Windows.Forms.Label
+    Friend WithEvents lb_kW_5 As System.Windows.Forms.Label
+    Friend WithEvents lb_Nm_3 As System.Windows.Forms.Label
+    Friend WithEvents lb_A_3 As System.Windows.Forms.Label
+    Friend WithEvents lb_Acc_time As System.Windows.Forms.Label
+    Friend WithEvents lb_kg_6 As System.Windows.Forms.Label
+    Friend WithEvents lb_kg_3 As System.Windows.Forms.Label
+    Friend WithEvents lb_Nm_2 As System.Windows.Forms.Label
+    Friend WithEvents t_total_inertia As System.Windows.Forms.TextBox
+    Friend WithEvents t_calc_speed As System.Windows.Forms.TextBox
+    Friend WithEvents lb_kW_4 As System.Windows.Forms.Label
+    Friend WithEvents t_dec_torque As System.Windows.Forms.TextBox
+    Friend WithEvents lb_A_2 As System.Windows.Forms.Label
+    Friend WithEvents lb_s_2 As System.Windows.Forms.Label
+    Friend WithEvents lb_Nm_5 As System.Windows.Forms.Label
+    Friend WithEvents t_max_res As System.Windows.Forms.TextBox
+    Friend WithEvents t_rope_weight As System.Windows.Forms.TextBox
+    Friend WithEvents t_RMS_current As System.Windows.Forms.TextBox
+    Friend WithEvents lb_Nm As System.Windows.Forms.Label
+    Friend WithEvents t_max_torque As System.Windows.Forms.TextBox
+    Friend WithEvents t_res_RMS_power As System.Windows.Forms.TextBox
+    Friend WithEvents t_counter As System.Windows.Forms.TextBox
+    Friend WithEvents t_inv_overload_needed As System.Windows.Forms.TextBox
+    Friend WithEvents t_torque_br As System.Windows.Forms.TextBox
+    Friend WithEvents t_Shaft_load As System.Windows.Forms.TextBox
+    Friend WithEvents t_res_peak_power As System.Windows.Forms.TextBox
+    Friend WithEvents lb_s As System.Windows.Forms.Label
+    Friend WithEvents t_inv_current_needed As System.Windows.Forms.TextBox
+    Friend WithEvents t_acc_torque As System.Windows.Forms.TextBox
+    Friend WithEvents t_RMS_torque As System.Windows.Forms.TextBox
+    Friend WithEvents t_rope_weight_nc As System.Windows.Forms.TextBox
+    Friend WithEvents t_torque_dr As System.Windows.Forms.TextBox
+    Friend WithEvents t_Cycle_time As System.Windows.Forms.TextBox
+    Friend WithEvents t_Acc_time As System.Windows.Forms.TextBox
+    Friend WithEvents lb_motor_load_limit As System.Windows.Forms.Label
+    Friend WithEvents lb_motor_limit As System.Windows.Forms.Label
+    Friend WithEvents lb_Motor_torque As System.Windows.Forms.Label
+    Friend WithEvents lb_RMS_Mech_power As System.Windows.Forms.Label
+    Friend WithEvents lb_perc_3 As System.Windows.Forms.Label
+    Friend WithEvents lb_perc_4 As System.Windows.Forms.Label
+    Friend WithEvents lb_mech_power As System.Windows.Forms.Label
+    Friend WithEvents lb_Nm_7 As System.Windows.Forms.Label
+    Friend WithEvents lb_kW_3 As System.Windows.Forms.Label
+    Friend WithEvents t_motor_limit As System.Windows.Forms.TextBox
+    Friend WithEvents t_motor_load_limit As System.Windows.Forms.TextBox
+    Friend WithEvents lb_kW_2 As System.Windows.Forms.Label
+    Friend WithEvents t_motor_torque As System.Windows.Forms.TextBox
+    Friend WithEvents t_RMS_mech_power As System.Windows.Forms.TextBox
+    Friend WithEvents t_mech_power As System.Windows.Forms.TextBox
+
+    Friend WithEvents bt_calculate As System.Windows.Forms.Button
+    Friend WithEvents Results_group As System.Windows.Forms.GroupBox
+    Friend WithEvents lb_calc_inv As System.Windows.Forms.Label
+    Friend WithEvents lb_A_20 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class UPS_form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents t_internal_L As System.Windows.Forms.TextBox
+    Friend WithEvents t_Drive_Active As System.Windows.Forms.TextBox
+    Friend WithEvents lb_mH_50 As System.Windows.Forms.Label
+    Friend WithEvents lb_total_uk As System.Windows.Forms.Label
+    Friend WithEvents lb_Internal_inductance As System.Windows.Forms.Label
+    Friend WithEvents lb_mH_51 As System.Windows.Forms.Label
+    Friend WithEvents lb_act_Power As System.Windows.Forms.Label
+    Friend WithEvents lb_Power_Calc As System.Windows.Forms.Label
+    Friend WithEvents lb_W_53 As System.Windows.Forms.Label
+    Friend WithEvents lb_W_52 As System.Windows.Forms.Label
+    Friend WithEvents lb_W_51 As System.Windows.Forms.Label
+    Friend WithEvents t_inv_losses As System.Windows.Forms.TextBox
+    Friend WithEvents lb_Inv_Losses As System.Windows.Forms.Label
+    Friend WithEvents t_Motor_losses As System.Windows.Forms.TextBox
+    Friend WithEvents lb_Motor_losses As System.Windows.Forms.Label
+    Friend WithEvents t_Gear_losses As System.Windows.Forms.TextBox
+    Friend WithEvents t_Hoisting_curr As System.Windows.Forms.TextBox
+    Friend WithEvents t_Mec_power As System.Windows.Forms.TextBox
+    Friend WithEvents lb_A_50 As System.Windows.Forms.Label
+    Friend WithEvents lb_Gear_losses As System.Windows.Forms.Label
+    Friend WithEvents lb_Hoisting_cur As System.Windows.Forms.Label
+    Friend WithEvents lb_W_50 As System.Windows.Forms.Label
+    Friend WithEvents lb_Mec_power As System.Windows.Forms.Label
+    Friend WithEvents bt_Calculate As System.Windows.Forms.Button
+    Friend WithEvents lb_customer As System.Windows.Forms.Label
+    Friend WithEvents lb_comments As System.Windows.Forms.Label
+    Friend WithEvents lb_project As System.Windows.Forms.Label
+    Friend WithEvents ch_Reactor As System.Windows.Forms.CheckBox
+    Friend WithEvents ch_In_Load As System.Windows.Forms.CheckBox
+    Friend WithEvents t_DC_React As System.Windows.Forms.TextBox
+    Friend WithEvents lb_DC_React As System.Windows.Forms.Label
+    Friend WithEvents lb_W_60 As System.Windows.Forms.Label
+    Public WithEvents PrintDoc As System.Drawing.Printing.PrintDocument
+    Friend WithEvents lb_W_10 As System.Windows.Forms.Label
+    Friend WithEvents t_hoisting_W As System.Windows.Forms.TextBox
+    Friend WithEvents lb_hoisting_W As System.Windows.Forms.Label
+    Friend WithEvents lb_emcy_speed As System.Windows.Forms.Label
+    Friend WithEvents lb_perc_20 As System.Windows.Forms.Label
+    Friend WithEvents red_timer As System.Windows.Forms.Timer
+    Public WithEvents t_total_ext As System.Windows.Forms.TextBox
+    Public WithEvents t_ext_cos As System.Windows.Forms.TextBox
+    Public WithEvents t_Active_ext As System.Windows.Forms.TextBox
+    Public WithEvents t_brake As System.Windows.Forms.TextBox
+    Public WithEvents t_controller As System.Windows.Forms.TextBox
+    Public WithEvents t_door_drives As System.Windows.Forms.TextBox
+    Public WithEvents t_light As System.Windows.Forms.TextBox
+    Public WithEvents t_gear_eff As System.Windows.Forms.TextBox
+    Public WithEvents t_shaft_eff As System.Windows.Forms.TextBox
+    Public WithEvents t_load_move As System.Windows.Forms.TextBox
+    Public WithEvents t_counter_mass As System.Windows.Forms.TextBox
+    Public WithEvents t_car_mass As System.Windows.Forms.TextBox
+    Public WithEvents t_rope_mass As System.Windows.Forms.TextBox
+End Class
