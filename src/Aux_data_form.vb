@@ -519,7 +519,7 @@ Public Class Aux_data_form
             If Get_decimal(TB_temp.Text) <= 0 Or Get_decimal(TB_temp.Text) > 1 Then
                 e.Cancel = True
                 TB_temp.SelectAll()
-                Error_unity.SetError(TB_temp, Aux_form_RM.GetString("301"))
+                Error_unity.SetError(TB_temp, Aux_form_RM.GetString("306"))
             End If
         Catch ex As Exception
             MessageBox.Show("Error 620: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

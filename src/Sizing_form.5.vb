@@ -32,7 +32,7 @@ Partial Public Class Sizing_form
             ' Ratings come only from the first entry matching series and supply.
             For Each sup_inv In Main_window.int_data.inv_lst
                 If (sup_inv.inv_series = cb_series.Text) And (sup_inv.inv_voltage = cb_supply.Text) Then
-                    For Each rate In sup_inv.lst
+                    For Each rate As inverter.rating_data In sup_inv.lst
                         cb_rating.Items.Add(rate.rating_name)
                     Next
                     Exit For
