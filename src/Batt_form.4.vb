@@ -310,7 +310,7 @@ Partial Public Class Batt_form
                 .Gearless = check_gearless.Checked
                 .Gear_inertia = Get_decimal(t_gear_inertia.Text)
                 .Gear_eff = Get_decimal(t_Gear_eff.Text)
-                .Gear_motor = Get_decimal(t_gear_car.Text)
+                .Gear_motor = Get_decimal(t_Gear_motor.Text)
                 .Gear_car = Get_decimal(t_gear_car.Text)
                 .Sheave_diam = Get_decimal(t_Sheave_diam.Text)
                 .Sheave_inertia = Get_decimal(t_Sheave_inertia.Text)
@@ -350,6 +350,7 @@ Partial Public Class Batt_form
                 t_date.Text = .Project_Date
                 t_comments.Text = .Comments
                 rb_Max_Speed.Checked = .Batt_Speed
+                rb_DC_voltage.Checked = Not .Batt_Speed
                 ch_sizing.Checked = .Sizing
                 t_Phase_Current.Text = .Phase_Current.ToString("F2")
                 t_Ke.Text = .Ke.ToString("F2")
@@ -403,7 +404,7 @@ Partial Public Class Batt_form
                 check_gearless.Checked = .Gearless
                 t_gear_inertia.Text = .Gear_inertia.ToString("F2")
                 t_Gear_eff.Text = .Gear_eff.ToString("F2")
-                t_gear_car.Text = .Gear_motor.ToString("F2")
+                t_Gear_motor.Text = .Gear_motor.ToString("F2")
                 t_gear_car.Text = .Gear_car.ToString("F2")
                 t_Sheave_diam.Text = .Sheave_diam.ToString("F2")
                 t_Sheave_inertia.Text = .Sheave_inertia.ToString("F2")

@@ -227,8 +227,8 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Ke.ToString("F2"), print_font_det).Width
                         current_header = textdat_length
                         e.Graphics.DrawString(Me.internal_data.Ke.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.DrawString(lb_stby_losses.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_stby_losses.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.DrawString(lb_Ke.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
+                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
                     End If
 
 
@@ -454,8 +454,8 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Ke.ToString("F2"), print_font_det).Width
                         current_header = textdat_length
                         e.Graphics.DrawString(Me.internal_data.Ke.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.DrawString(lb_stby_losses.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_stby_losses.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.DrawString(lb_Ke.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
+                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
                     End If
 
                 End If

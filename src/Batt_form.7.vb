@@ -108,11 +108,11 @@ Partial Public Class Batt_form
                         I_a_st = .Stby_Losses + (.Full_Losses * (.Average_RMS_Current / .Full_current))
 
                         If (Op_IM.Checked = True) Then
-                            .Max_Output_Freq = (.IM_poles / 2 / 60) * (.Motor_Speed + (.IM_Frequency * (120 / .IM_poles)) - .Motor_Speed)
+                            .Max_Output_Freq = (.IM_poles / 2 / 60) * (.Max_Speed + (.IM_Frequency * (120 / .IM_poles)) - .Motor_Speed)
                             .Min_AC_voltage = (.Max_Output_Freq * .Motor_voltage / .IM_Frequency) + (Sqrt(3) * .IM_Stator_Resistance * .Average_RMS_Current)
                             .Min_DC_voltage = .Min_AC_voltage * Sqrt(2) / 0.95
                         Else
-                            .Max_Output_Freq = .Max_Speed * .IM_poles / 120
+                            .Max_Output_Freq = .Max_Speed * .PM_Motor_Poles / 120
                             .Min_AC_voltage = (.Max_Speed * .Ke / 1000) + (Sqrt(3) * .Average_RMS_Current * .PM_Stator_Resistance)
                             .Min_DC_voltage = .Min_AC_voltage * Sqrt(2) / 0.95
                         End If

@@ -155,6 +155,7 @@ Partial Public Class EFF_form
                 t_Shaft_height.Text = .Shaft_height.ToString("f2")
                 t_Lift_Speed.Text = .Lift_speed.ToString("f2")
                 t_average_trip.Text = .Average_time.ToString("f2")
+                ch_Auto.Checked = .Auto_time
                 t_trips.Text = .Trips_day.ToString
                 t_working_days.Text = .Days_year.ToString
                 cb_series.SelectedItem = .Inv_series
@@ -162,6 +163,7 @@ Partial Public Class EFF_form
                 t_stby_losses.Text = .Stby_Losses.ToString("f2")
                 t_full_losses.Text = .Full_Losses.ToString("f2")
                 t_full_current.Text = .Full_current.ToString("f2")
+                ch_OFF.Checked = .OFF_Stby
 
                 ' Standby Consumptions:
                 t_light.Text = .Light_cons_stby.ToString("f2")
@@ -220,6 +222,12 @@ Partial Public Class EFF_form
                 t_75_energy.Text = .load_75_energy.ToString("f2")
                 t_meas_distance.Text = .meas_distance.ToString("f2")
 
+                ch_AFE.Checked = .AFE
+                ' Note "conv.type" for selecting one item it's not the converter class but a string.
+
+                cb_conv.SelectedIndex = -1
+                cb_conv.SelectedItem = .conv.type
+
                 ' Classification:
                 If .Usage_category = 0 Then
                     DeleteResults()
@@ -233,11 +241,6 @@ Partial Public Class EFF_form
                     Eff_result = .Eff_class
                     Draw_result(Eff_result)
                 End If
-                ch_AFE.Checked = .AFE
-                ' Note "conv.type" for selecting one item it's not the converter class but a string.
-
-                cb_conv.SelectedIndex = -1
-                cb_conv.SelectedItem = .conv.type
 
             End With
         Catch ex As Exception

@@ -548,8 +548,8 @@ Partial Public Class EFF_form
     End Sub
     ''' <summary>
     ''' Standby losses, shaft height, average time and speed must all be nonzero. Measured no-load
-    ''' also needs energy and distance. The spectrum and computed paths return True once the common
-    ''' checks pass.
+    ''' also needs energy and distance, and the load spectrum all four energies and the distance.
+    ''' The computed path returns True once the common checks pass.
     ''' </summary>
     Public Function Input_Data_ok() As Boolean
         Try
@@ -574,7 +574,7 @@ Partial Public Class EFF_form
                                         Or internal_data.load_25_energy = 0 Or internal_data.load_50_energy = 0 _
                                          Or internal_data.load_75_energy = 0
 
-                    Input_Data_ok = True
+                    Input_Data_ok = Not Data_80_ok
                 End If
             Else
                 Input_Data_ok = True

@@ -214,8 +214,8 @@ Partial Public Class EFF_form
                 o_motor = 80
                 i_motor = 100
             Else
-                o_motor_value = 1
-                i_motor_value = 1
+                o_motor_value = 100
+                i_motor_value = 100
                 o_motor = 0
                 i_motor = 100
             End If

@@ -589,11 +589,11 @@ Partial Public Class Sizing_form
                         e.Graphics.DrawString(lb_RMS_current.Text & ":", small_font, Brushes.Black, New Rectangle(far_left_dr_br_rope, top_drive_rope, far_right_dr_br_rope - text_length - far_left_dr_br_rope, 5000))
                         e.Graphics.MeasureString(lb_RMS_current.Text & ":", small_font, New SizeF(far_right_dr_br_rope - text_length - far_left_dr_br_rope, 500), New StringFormat(), chars_fitted, temp_height)
 
-                        e.Graphics.DrawString(lb_kW_5.Text, small_font, Brushes.Black, middle_right_dr_br_rope, top_drive_rope)
-                        text_length = e.Graphics.MeasureString(internal_data.Br_Pow_RMS.ToString("F2"), small_font).Width
-                        e.Graphics.DrawString(internal_data.Br_Pow_RMS.ToString("F2"), small_font, Brushes.Black, middle_right_dr_br_rope - text_length, top_drive_rope)
-                        e.Graphics.DrawString(lb_res_rms_power.Text & ":", small_font, Brushes.Black, New Rectangle(right_dr_br_rope, top_drive_rope, middle_right_dr_br_rope - text_length - right_dr_br_rope, 5000))
-                        e.Graphics.MeasureString(lb_res_rms_power.Text & ":", small_font, New SizeF(middle_right_dr_br_rope - text_length - right_dr_br_rope, 500), New StringFormat(), chars_fitted, actual_print_position)
+                        e.Graphics.DrawString(lb_ohm.Text, small_font, Brushes.Black, middle_right_dr_br_rope, top_drive_rope)
+                        text_length = e.Graphics.MeasureString(internal_data.Max_Res_value.ToString("F2"), small_font).Width
+                        e.Graphics.DrawString(internal_data.Max_Res_value.ToString("F2"), small_font, Brushes.Black, middle_right_dr_br_rope - text_length, top_drive_rope)
+                        e.Graphics.DrawString(lb_max_res.Text & ":", small_font, Brushes.Black, New Rectangle(right_dr_br_rope, top_drive_rope, middle_right_dr_br_rope - text_length - right_dr_br_rope, 5000))
+                        e.Graphics.MeasureString(lb_max_res.Text & ":", small_font, New SizeF(middle_right_dr_br_rope - text_length - right_dr_br_rope, 500), New StringFormat(), chars_fitted, actual_print_position)
                     End If
                     ' The extra line separates the current and power rows from the time and torque
                     ' rows.
@@ -672,10 +672,8 @@ Partial Public Class Sizing_form
                     top_drive_rope = top_drive_rope + text_height * temp_height
                     If top_drive_rope < e.PageBounds.Bottom And top_drive_rope < rect1.Top Then
                         e.Graphics.DrawString(lb_rpm_2.Text, small_font, Brushes.Black, far_right_dr_br_rope, top_drive_rope)
-                        ' The same Motor_Speed field as the input row, printed here under the
-                        ' calculated-speed label.
-                        text_length = e.Graphics.MeasureString(internal_data.Motor_Speed.ToString("F2"), small_font).Width
-                        e.Graphics.DrawString(internal_data.Motor_Speed.ToString("F2"), small_font, Brushes.Black, far_right_dr_br_rope - text_length, top_drive_rope)
+                        text_length = e.Graphics.MeasureString(internal_data.Calc_Motor_speed.ToString("F2"), small_font).Width
+                        e.Graphics.DrawString(internal_data.Calc_Motor_speed.ToString("F2"), small_font, Brushes.Black, far_right_dr_br_rope - text_length, top_drive_rope)
                         e.Graphics.DrawString(lb_calc_speed.Text & ":", small_font, Brushes.Black, New Rectangle(far_left_dr_br_rope, top_drive_rope, far_right_dr_br_rope - text_length - far_left_dr_br_rope, 5000))
                         e.Graphics.MeasureString(lb_calc_speed.Text & ":", small_font, New SizeF(far_right_dr_br_rope - text_length - far_left_dr_br_rope, 500), New StringFormat(), chars_fitted, temp_height)
                     End If

@@ -166,8 +166,12 @@ Partial Public Class UPS_form
     End Sub
 
     Public Sub load_data()
+        ' The boxes' TextChanged handlers write into internal_data, so the values are read from
+        ' this reference while a scratch object takes those writes.
+        Dim shown_data As ups_data = internal_data
+        internal_data = New ups_data
         Try
-            With internal_data
+            With shown_data
                 'Project
                 'Tab
                 Main_window.int_data.Data_Version = .Data_ver
@@ -192,10 +196,10 @@ Partial Public Class UPS_form
                 t_load_move.Text = .Load_Move.ToString("f2")
                 t_shaft_eff.Text = .Shaft_Eff.ToString("f2")
                 t_gear_eff.Text = .Gear_Eff.ToString("f2")
-                t_hoisting_W.Text = .Hoisting_Power.ToString("f2")
                 'UPS_drive
                 cb_series.SelectedItem = .Inv_series
                 cb_Inv.SelectedItem = .Inv_used
+                t_hoisting_W.Text = .Hoisting_Power.ToString("f2")
                 t_stby_losses.Text = .Stby_Losses.ToString("f2")
                 t_full_losses.Text = .Full_Losses.ToString("f2")
                 t_full_current.Text = .Full_current.ToString("f2")
@@ -227,9 +231,11 @@ Partial Public Class UPS_form
                 t_UPS_total.Text = .UPS_Total_Pow.ToString("f2")
             End With
         Catch ex As Exception
+            internal_data = shown_data
             MessageBox.Show("Error 305: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
+        internal_data = shown_data
     End Sub
 
     Public Sub load_form(ByVal load_path As String)

@@ -14,8 +14,9 @@ Partial Public Class UPS_form
 
             With internal_data
                 'Select inverter parameters
-                .DC_React_mH = Main_window.int_data.inv_lst(cb_Inv.SelectedIndex).DC_Reactor
-                .Int_Induc = Main_window.int_data.inv_lst(cb_Inv.SelectedIndex).Internal_Reactor
+                Dim drv As inverter = Main_window.int_data.inv_lst.Find(Function(inv) inv.inv_type = cb_Inv.SelectedItem)
+                .DC_React_mH = drv.DC_Reactor
+                .Int_Induc = drv.Internal_Reactor
 
                 ' A stored 0 falls back to 400 V.
                 If My.Settings.UPS_volt = 0 Then
@@ -36,7 +37,7 @@ Partial Public Class UPS_form
                     .Mech_Power = .Emcy_speed * .Hoisting_Power / 100
                     .Inv_Loss = .Stby_Losses + .Full_Losses * (.Hoisting_Current / .Full_current)
                 Else
-                    .Hoisting_Current = Math.Sqrt(.Motor_Current ^ 2 * (1 - .Motor_PF ^ 2) + .Motor_Current * .Motor_PF * (.Hoisting_Power / .Motor_Power) ^ 2 * (1 - .Shaft_Eff * .Gear_Eff / 10000) ^ 2)
+                    .Hoisting_Current = Math.Sqrt(.Motor_Current ^ 2 * (1 - .Motor_PF ^ 2) + (.Motor_Current * .Motor_PF * (.Hoisting_Power / .Motor_Power) * (1 - .Shaft_Eff * .Gear_Eff / 10000)) ^ 2)
                     .Mech_Power = .Emcy_speed * (1 - .Shaft_Eff / 100) * .Hoisting_Power / 100
                     .Inv_Loss = .Stby_Losses + .Full_Losses * (1 - .Shaft_Eff / 100) * (.Hoisting_Current / .Full_current)
                 End If
