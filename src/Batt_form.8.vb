@@ -97,6 +97,9 @@ Partial Class Batt_form
     Public Sub redo()
         MsgBox("Clicked on redo" + Text)
     End Sub
+    Public Sub ext_click()
+        Source_sel.import_data(Me)
+    End Sub
 #End Region
 #Region "Localization"
     Public Sub Adapt_UI()

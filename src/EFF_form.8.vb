@@ -338,6 +338,10 @@ Partial Public Class EFF_form
         load_data(undo_data.Peek())
     End Sub
 
+    Public Sub ext_click()
+        Source_sel.import_data(Me)
+    End Sub
+
     ''' <summary>
     ''' A new energy_data is made for every step, so later edits never change a snapshot already on
     ''' the stack.

@@ -279,6 +279,15 @@ Partial Public Class Sizing_form
 
             ' adapts ui to recent data/events
             Adapt_UI()
+            With group_lst
+                .Add(project_group.Text)
+                .Add(Lift_Char_group.Text)
+                .Add(weight_group.Text)
+                .Add(Motor_group.Text)
+                .Add(Gear_group.Text)
+                .Add(Traffic_group.Text)
+                .Add(Inverter_Group.Text)
+            End With
 
             ' add ropes base
             If internal_data.ext_ropes.name = "" Then

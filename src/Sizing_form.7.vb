@@ -600,6 +600,10 @@ Partial Public Class Sizing_form
     MsgBox("Clicked on redo" & Me.Text)
   End Sub
 
+  Public Sub ext_click()
+    Source_sel.import_data(Me)
+  End Sub
+
   Private Sub perc_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_Ropes_comp.Validated, t_weight_comp.Validated
     ' This clears every error on Error_perc once either percentage box validates.
     Error_perc.Clear()

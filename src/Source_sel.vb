@@ -36,6 +36,56 @@ Public Class Source_sel
         Next
     End Sub
 
+    ''' <summary>
+    ''' Data import into the active window target: on OK, each chosen group takes from the chosen
+    ''' window the Text (and the Checked state of check and radio boxes) of the control with the
+    ''' same Name in the group with the same caption.
+    ''' </summary>
+    Public Shared Sub import_data(ByVal target As Form)
+        Try
+            Using dialog As New Source_sel
+                If dialog.ShowDialog(Main_window) <> DialogResult.OK Or dialog.li_form_list.SelectedIndex = -1 Then Exit Sub
+                Dim source As Form = Main_window.MdiChildren(dialog.li_form_list.SelectedIndex)
+                For Each caption As String In dialog.li_data.SelectedItems
+                    Dim to_group As Control = find_group(target, caption)
+                    Dim from_group As Control = find_group(source, caption)
+                    If to_group Is Nothing Or from_group Is Nothing Then Continue For
+                    For Each input As Control In inputs(to_group)
+                        Dim found() As Control = from_group.Controls.Find(input.Name, True)
+                        If found.Length = 0 Then Continue For
+                        If TypeOf input Is CheckBox Then
+                            CType(input, CheckBox).Checked = CType(found(0), CheckBox).Checked
+                        ElseIf TypeOf input Is RadioButton Then
+                            CType(input, RadioButton).Checked = CType(found(0), RadioButton).Checked
+                        Else
+                            input.Text = found(0).Text
+                        End If
+                    Next
+                Next
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Error 1101: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Shared Function find_group(ByVal parent As Control, ByVal caption As String) As Control
+        For Each ctrl As Control In parent.Controls
+            If TypeOf ctrl Is GroupBox AndAlso ctrl.Text = caption Then Return ctrl
+            Dim inner As Control = find_group(ctrl, caption)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function inputs(ByVal parent As Control) As List(Of Control)
+        Dim found As New List(Of Control)
+        For Each ctrl As Control In parent.Controls
+            If TypeOf ctrl Is TextBox Or TypeOf ctrl Is ComboBox Or TypeOf ctrl Is CheckBox Or TypeOf ctrl Is RadioButton Then found.Add(ctrl)
+            found.AddRange(inputs(ctrl))
+        Next
+        Return found
+    End Function
+
     Public Sub Adapt_UI()
         OK_Button.Text = Main_window.LocRM.GetString("9")
         Cancel_Button.Text = Main_window.LocRM.GetString("40")

@@ -540,6 +540,10 @@ Partial Public Class UPS_form
         MsgBox("Clicked on redo" & Text)
     End Sub
 
+    Public Sub ext_click()
+        Source_sel.import_data(Me)
+    End Sub
+
 #End Region
 
 End Class
