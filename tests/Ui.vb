@@ -27,11 +27,12 @@ Public Module Ui
 
     ''' <summary>
     ''' Runs the action; every modal form that opens meanwhile is handed to answer, and a message
-    ''' box left open is closed. Returns the texts of the message boxes that were shown.
+    ''' box is answered with reply. Returns the texts of the message boxes that were shown.
     ''' </summary>
-    Public Function Answering(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
+    Public Function Answering(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing, Optional ByVal reply As DialogResult = DialogResult.Cancel) As List(Of String)
         Dim messages As New List(Of String)
         Dim seen As New HashSet(Of Form)
+        Dim failure As Exception = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -39,9 +40,14 @@ Public Module Ui
                                        seen.Add(f)
                                        If f.GetType().Name = "MessageBoxForm" Then
                                            messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                                           f.Close()
+                                           f.DialogResult = reply
                                        ElseIf answer IsNot Nothing Then
-                                           answer(f)
+                                           Try
+                                               answer(f)
+                                           Catch ex As Exception
+                                               failure = ex
+                                               f.Close()
+                                           End Try
                                        End If
                                    Next
                                End Sub
@@ -52,6 +58,63 @@ Public Module Ui
         Finally
             timer.Stop()
         End Try
+        If failure IsNot Nothing Then Throw failure
         Return messages
+    End Function
+
+    ''' <summary>
+    ''' Clicks a menu item of the main window and returns the tool window it opened.
+    ''' </summary>
+    Public Function Open(Of T As Form)(ByVal item As ToolStripMenuItem) As T
+        item.Enabled = True
+        item.PerformClick()
+        Application.DoEvents()
+        Return CType(Main().ActiveMdiChild, T)
+    End Function
+
+    ''' <summary>
+    ''' A click on a control that has no PerformClick, such as a picture.
+    ''' </summary>
+    Public Sub Click(ByVal ctrl As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctrl, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Presses a button as a user does: the focus moves to it first, so the box that had it is
+    ''' validated then.
+    ''' </summary>
+    Public Sub Press(ByVal button As Button)
+        button.Focus()
+        Application.DoEvents()
+        button.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Closes every tool window, answering No to the unsaved-changes question, and sets the
+    ''' permissions and menu items back from the password, as the program does.
+    ''' </summary>
+    Public Sub CloseAll()
+        Answering(Sub() Main().CloseAllToolStripMenuItem.PerformClick(), reply:=DialogResult.No)
+        MyProject.Forms.Opt_Form.get_permissions()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the data picker: brand and model for motors, else the family and, for sheaves, the
+    ''' first diameter row; then presses OK.
+    ''' </summary>
+    Public Function Picking(ByVal item As String, Optional ByVal model As String = Nothing) As Action(Of Form)
+        Return Sub(f)
+                   Dim picker As data_sel_form = CType(f, data_sel_form)
+                   If model Is Nothing Then
+                       picker.cb_fam.SelectedItem = item
+                       If picker.dg_sheaves.Rows.Count > 0 Then picker.dg_sheaves.Rows(0).Cells(0).Selected = True
+                   Else
+                       picker.cb_manu.SelectedItem = item
+                       picker.cb_type.SelectedItem = model
+                   End If
+                   picker.OK_Button.PerformClick()
+               End Sub
     End Function
 End Module
