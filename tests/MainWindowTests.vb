@@ -124,6 +124,7 @@ Public Class MainWindowTests
         Assert.Equal("1234-5678", typed)
         Assert.False(main.SaveToolStripMenuItem.Enabled Or main.SaveAsToolStripMenuItem.Enabled)
         Assert.False(main.UPSWindowToolStripMenuItem.Enabled Or main.BattWindowToolStripMenuItem.Enabled Or main.VDI4707WindowToolStripMenuItem.Enabled)
+        MySettings.Default.Password = ""
     End Sub
 
     <Fact>

@@ -117,4 +117,22 @@ Public Module Ui
                    picker.OK_Button.PerformClick()
                End Sub
     End Function
+    ''' <summary>
+    ''' Answers a file dialog: types the path into its file name box and presses Save or Open.
+    ''' </summary>
+    Public Function Naming(ByVal file As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Raises Validating on a box as leaving it does; returns False when the box refuses the value.
+    ''' </summary>
+    Public Function Validates(ByVal box As Control) As Boolean
+        Dim e As New ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
+        Return Not e.Cancel
+    End Function
 End Module
