@@ -146,4 +146,20 @@ Public Class SizingTests
         IO.File.Delete(file)
     End Sub
 
+    <Fact>
+    Public Sub Print_draws_the_inputs_and_results_with_the_calculated_speed_and_the_maximum_resistor()
+        Dim sizing As Sizing_form = Chosen()
+        sizing.t_project.Text = "Tower 7"
+        sizing.bt_calculate.PerformClick()
+        If Not sizing.Add_Res_group.Visible Then sizing.bt_Show_Add.PerformClick()
+        Dim text As String = Ui.Printed(sizing.PrintDoc)
+        Assert.Empty(Ui.Previewed())
+        Assert.Contains("Tower 7", text)
+        Assert.Contains("A-4015", text)
+        ' The calculated speed, not the motor's rated 120 rpm, and the maximum braking resistor
+        ' value beside the average RMS current.
+        Assert.Contains(sizing.t_calc_speed.Text, text)
+        Assert.Contains("Average RMS current: ohm" & vbLf & sizing.t_max_res.Text, text)
+    End Sub
+
 End Class

@@ -135,4 +135,42 @@ Public Module Ui
         GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
         Return Not e.Cancel
     End Function
+    ''' <summary>
+    ''' File > Print Preview of the active window; returns the message boxes it showed.
+    ''' </summary>
+    Public Function Previewed() As List(Of String)
+        Return Answering(Sub() Main().PrintPreviewToolStripMenuItem.PerformClick(),
+                         Sub(f)
+                             For i As Integer = 1 To 10
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(50)
+                             Next
+                             f.Close()
+                         End Sub)
+    End Function
+
+    ''' <summary>
+    ''' File > Print of the active window to the PDF printer queue (see README); returns the text
+    ''' of the printed PDF. Mono draws the page larger than the sheet, so wide margins, as set in
+    ''' Print Setup, keep the columns on it.
+    ''' </summary>
+    Public Function Printed(ByVal doc As Drawing.Printing.PrintDocument) As String
+        doc.DefaultPageSettings.Margins = New Drawing.Printing.Margins(40, 300, 100, 100)
+        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        If Directory.Exists(folder) Then Array.ForEach(Directory.GetFiles(folder), AddressOf File.Delete)
+        Dim messages As List(Of String) = Answering(Sub() Main().PrintToolStripMenuItem.PerformClick(),
+                  Sub(f) f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())
+        Dim deadline As Date = Now.AddSeconds(60)
+        Do While Now < deadline
+            Threading.Thread.Sleep(500)
+            If Not Directory.Exists(folder) Then Continue Do
+            For Each pdf As String In Directory.GetFiles(folder, "*.pdf")
+                Dim reader As Process = Process.Start(New ProcessStartInfo("pdftotext", "-raw """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim text As String = reader.StandardOutput.ReadToEnd()
+                reader.WaitForExit()
+                If reader.ExitCode = 0 And text.Trim() <> "" Then Return text
+            Next
+        Loop
+        Throw New TimeoutException("Nothing was printed. " & String.Join(" ", messages))
+    End Function
 End Module
