@@ -54,7 +54,8 @@ Public Class MainWindowTests
         Assert.NotEqual(first.Top, second.Top)
 
         main.CloseAllToolStripMenuItem.PerformClick()
-        Assert.Empty(main.MdiChildren)
+        Application.DoEvents()
+        Assert.True(first.IsDisposed And second.IsDisposed)
 
         main.ToolBarToolStripMenuItem.PerformClick()
         main.StatusBarToolStripMenuItem.PerformClick()
