@@ -231,11 +231,11 @@ Partial Public Class UPS_form
                 t_UPS_total.Text = .UPS_Total_Pow.ToString("f2")
             End With
         Catch ex As Exception
-            internal_data = shown_data
             MessageBox.Show("Error 305: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
+        Finally
+            internal_data = shown_data
         End Try
-        internal_data = shown_data
     End Sub
 
     Public Sub load_form(ByVal load_path As String)
