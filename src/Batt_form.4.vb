@@ -340,8 +340,12 @@ Partial Public Class Batt_form
     ''' 408 and leaves the controls before it already loaded.
     ''' </summary>
     Public Sub load_data()
+        ' External_TextChanged writes into internal_data, so the values are read from this
+        ' reference while a scratch object takes those writes.
+        Dim shown_data As Batt_data = internal_data
+        internal_data = New Batt_data
         Try
-            With internal_data
+            With shown_data
                 ' The version goes from the record into Main_window.int_data, the opposite
                 ' direction to store_data, which copies it from there.
                 Main_window.int_data.Data_Version = .Data_Ver
@@ -429,6 +433,8 @@ Partial Public Class Batt_form
             End With
         Catch ex As Exception
             MessageBox.Show("Error 408: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            internal_data = shown_data
         End Try
     End Sub
 

@@ -9,6 +9,8 @@ Partial Public Class Batt_form
             Dim F_acc, I_t, W_m, P_a, E_fl_d, Cap_req As Decimal
             Dim I_a_acc, I_a_dec, I_a_rt, I_a_st, Av_a_rms As Decimal
             Dim E_a_rms As Decimal
+            ' In sizing, Ke follows the back EMF and speed shown, also when neither was typed.
+            ke_calc(Me, EventArgs.Empty)
             ' Inputs must be copied into internal_data before the With block reads them.
             Store_data()
 

@@ -348,7 +348,6 @@ Partial Public Class EFF_form
             certalg = myDESprovider.CreateDecryptor(byteKey, byteIV)
             certstore = New CryptoStream(myfilestream, certalg, CryptoStreamMode.Read)
             deserializeData = CType(mySerializer.Deserialize(certstore), energy_data)
-            Me.internal_data = deserializeData
             myfilestream.Close()
 
             ' Change the path:
@@ -359,7 +358,8 @@ Partial Public Class EFF_form
                 Me.Text = Me.Text & " - " & load_path
             End If
             path = load_path ' Change path
-            load_data(Me.internal_data) ' fills form.
+            load_data(deserializeData) ' fills form.
+            Me.internal_data = deserializeData
             saved = True
             add_undo_step()
 

@@ -196,6 +196,8 @@ Partial Public Class UPS_form
                 t_load_move.Text = .Load_Move.ToString("f2")
                 t_shaft_eff.Text = .Shaft_Eff.ToString("f2")
                 t_gear_eff.Text = .Gear_Eff.ToString("f2")
+                ch_In_Load.Checked = .In_Load
+                ch_Reactor.Checked = .DC_Reactor
                 'UPS_drive
                 cb_series.SelectedItem = .Inv_series
                 cb_Inv.SelectedItem = .Inv_used
@@ -213,14 +215,12 @@ Partial Public Class UPS_form
                 t_ON_time.Text = .ON_time.ToString("f2")
                 t_Overload.Text = .Overload_Capacity.ToString("f2")
                 t_Max_CF.Text = .Max_CF.ToString("f2")
-                ch_In_Load.Checked = .In_Load
                 'Results
                 t_Hoisting_curr.Text = .Hoisting_Current.ToString("f2")
                 t_Mec_power.Text = .Mech_Power.ToString("f2")
                 t_Gear_losses.Text = .Gear_Loss.ToString("f2")
                 t_Motor_losses.Text = .Motor_Loss.ToString("f2")
                 t_inv_losses.Text = .Inv_Loss.ToString("f2")
-                ch_Reactor.Checked = .DC_Reactor
                 t_DC_React.Text = .DC_React_mH.ToString("f2")
                 t_internal_L.Text = .Int_Induc.ToString("f2")
                 t_Drive_Active.Text = .Dr_Act_Pow.ToString("f2")

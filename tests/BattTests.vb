@@ -155,6 +155,9 @@ Public Class BattTests
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".BATT")
         Dim batt As Batt_form = Sizing(Me.Opened())
         batt.t_project.Text = "Hospital"
+        batt.t_controller_op.Text = "250"
+        batt.t_door_drives_op.Text = "400"
+        batt.t_brake_op.Text = "180"
         batt.check_gearless.Checked = False
         batt.t_Gear_motor.Text = "20"
         batt.bt_calc.PerformClick()
@@ -165,10 +168,12 @@ Public Class BattTests
         Assert.NotSame(batt, opened)
         Assert.True(opened.rb_DC_voltage.Checked And opened.ch_sizing.Checked)
         Assert.Equal(20D, Decimal.Parse(opened.t_Gear_motor.Text))
+        Assert.Equal({250D, 400D, 180D}, {opened.t_controller_op, opened.t_door_drives_op, opened.t_brake_op}.Select(Function(t) Decimal.Parse(t.Text)))
         Assert.Equal(batt.t_rescue_time.Text, opened.t_rescue_time.Text)
         opened.cb_Inv.SelectedItem = "A-4015"
         opened.bt_calc.PerformClick()
         Assert.Equal(batt.t_rescue_time.Text, opened.t_rescue_time.Text)
+        Assert.Equal(batt.t_needed_cap.Text, opened.t_needed_cap.Text)
 
         Dim text As String = Ui.Printed(opened.PrintDoc)
         Assert.Contains("Hospital", text)

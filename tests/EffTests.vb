@@ -128,6 +128,11 @@ Public Class EffTests
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".Eff")
         Dim eff As EFF_form = Measured()
         eff.t_model.Text = "Panorama"
+        Dim loads As String() = {"t_light", "t_controller", "t_door_drives", "t_brake", "t_light_op", "t_controller_op", "t_door_drives_op", "t_brake_op"}
+        Dim values As String() = {"25.00", "40.00", "10.00", "10.00", "40.00", "100.00", "150.00", "60.00"}
+        For i As Integer = 0 To loads.Length - 1
+            eff.Controls.Find(loads(i), True)(0).Text = values(i)
+        Next
         eff.ch_Auto.Checked = True
         eff.ch_OFF.Checked = True
         eff.ch_AFE.Checked = True
@@ -141,10 +146,12 @@ Public Class EffTests
         Assert.Equal("Panorama", opened.t_model.Text)
         Assert.True(opened.ch_Auto.Checked And opened.ch_OFF.Checked And opened.ch_AFE.Checked)
         Assert.Equal("R-4015", opened.cb_conv.SelectedItem)
+        Assert.Equal(values, loads.Select(Function(n) opened.Controls.Find(n, True)(0).Text))
         Assert.Equal(eff.t_stby_demand.Text, opened.t_stby_demand.Text)
         Assert.Equal(eff.t_energy_year.Text, opened.t_energy_year.Text)
         opened.bt_calculate.PerformClick()
         Assert.Equal(eff.t_stby_demand.Text, opened.t_stby_demand.Text)
+        Assert.Equal(eff.t_energy_year.Text, opened.t_energy_year.Text)
 
         Dim text As String = Ui.Printed(opened.PrintDoc)
         Assert.Contains("Panorama", text)

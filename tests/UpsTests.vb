@@ -111,6 +111,8 @@ Public Class UpsTests
         ups.t_speed.Text = "1.6"
         ups.t_emcy_speed.Text = "25"
         ups.t_floor_level.Text = "3.5"
+        ups.ch_In_Load.Checked = True
+        ups.ch_Reactor.Checked = True
         ups.bt_Calculate.PerformClick()
         Ui.Answering(Sub() main.SaveAsToolStripMenuItem.PerformClick(), Ui.Naming(file))
 
@@ -120,15 +122,20 @@ Public Class UpsTests
         other.load_form(file)
         For Each name As String In {"t_project", "t_light", "t_controller", "t_door_drives", "t_brake", "t_ext_cos", "t_Active_ext", "t_total_ext",
                                     "t_load_mass", "t_car_mass", "t_rope_mass", "t_counter_mass", "t_load_move", "t_speed", "t_emcy_speed",
-                                    "t_floor_level", "t_ON_time", "t_hoisting_W", "t_Hoisting_curr", "t_UPS_total"}
+                                    "t_floor_level", "t_ON_time", "t_hoisting_W", "t_Hoisting_curr", "t_Mec_power", "t_Gear_losses",
+                                    "t_Motor_losses", "t_inv_losses", "t_DC_React", "t_UPS_total"}
             Assert.Equal(ups.Controls.Find(name, True)(0).Text, other.Controls.Find(name, True)(0).Text)
         Next
         Assert.Equal("B-4012", other.cb_Inv.SelectedItem)
+        Assert.True(other.ch_In_Load.Checked And other.ch_Reactor.Checked)
 
         Dim text As String = Ui.Printed(other.PrintDoc)
         Assert.Contains("Block C", text)
         Assert.Contains(other.t_UPS_total.Text, text)
+        Assert.Contains(other.t_Hoisting_curr.Text, text)
         Assert.Empty(Ui.Previewed())
+        other.bt_Calculate.PerformClick()
+        Assert.Equal(ups.t_UPS_total.Text, other.t_UPS_total.Text)
 
         other.t_project.Text = "Block D"
         Assert.Equal({"Would you like to save the changes?"}, Ui.Answering(Sub() other.Close()))
