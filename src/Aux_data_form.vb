@@ -22,7 +22,12 @@ Public Class Aux_data_form
     Private Sub Aux_data_form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'copies the external database internally for ease of modifications
         Try
-            internal_data = Main_window.ext_db
+            ' A copy through XML, so that only OK hands the edits to Main_window.ext_db.
+            Dim copier As New XmlSerializer(GetType(aux_data))
+            Dim copy_stream As New MemoryStream
+            copier.Serialize(copy_stream, Main_window.ext_db)
+            copy_stream.Position = 0
+            internal_data = CType(copier.Deserialize(copy_stream), aux_data)
             DG_motors.Rows.Clear()
             ' DG_motors does not allow user-added rows, so the grid holds exactly one row per
             ' motor and bat_ind stays in step with the list.
@@ -502,7 +507,8 @@ Public Class Aux_data_form
             serial_class.Serialize(fs, internal_data)
             fs.Flush()
             fs.Close()
-            Me.Close()
+            ' Ends the dialog without validating the new-motor boxes, which Close does under Mono.
+            Me.DialogResult = DialogResult.OK
         Catch ex As Exception
             MessageBox.Show("Error 619: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -162,10 +162,27 @@ Public Class MainWindowTests
         Dim file_path As String = Path.Combine(Application.StartupPath, "ext_db.xml")
         Dim shipped As String = File.ReadAllText(file_path)
         Try
+            ' Cancel hands nothing on: a new family and an edited diameter stay in the dialog.
+            Dim compact_weight As Decimal = main.ext_db.rope_lst.Find(Function(r) r.name = "Compact").d_lst(0).weight
+            Ui.Answering(Sub() main.ToolStripMenuItem1.PerformClick(),
+                         Sub(f)
+                             Dim aux As Aux_data_form = CType(f, Aux_data_form)
+                             aux.TabControl1.SelectedTab = aux.Rope_tab
+                             aux.t_add.Text = "Cancelled ropes"
+                             Ui.Press(aux.bt_add)
+                             aux.cb_group_sel.SelectedItem = "Compact"
+                             Edit(aux.dg_ropes, 1, "9.9")
+                             Ui.Press(aux.Cancel_Button)
+                         End Sub)
+            Assert.DoesNotContain(main.ext_db.rope_lst, Function(r) r.name = "Cancelled ropes")
+            Assert.Equal(compact_weight, main.ext_db.rope_lst.Find(Function(r) r.name = "Compact").d_lst(0).weight)
+
             Ui.Answering(Sub() main.ToolStripMenuItem1.PerformClick(),
                          Sub(f)
                              Dim aux As Aux_data_form = CType(f, Aux_data_form)
                              Assert.Equal(main.ext_db.motor_lst.Count, aux.DG_motors.RowCount)
+                             Assert.DoesNotContain("Cancelled ropes", aux.cb_group_sel.Items.Cast(Of String)())
+                             aux.TabControl1.SelectedTab = aux.Motor_Tab
                              aux.ActiveControl = aux.t_brand
                              aux.t_brand.Text = "Test brand"
                              aux.t_type.Text = "T-1"
@@ -191,11 +208,9 @@ Public Class MainWindowTests
                              aux.TabControl1.SelectedTab = aux.Sheave_tab
                              aux.t_sh_add.Text = "Test sheaves"
                              Ui.Press(aux.bt_sh_add)
-                             ' Mono validates every box when the dialog closes, and the motor boxes
-                             ' were emptied by Add: the user types valid values back first.
-                             aux.t_Motor_Cos_phi.Text = "0.8"
-                             aux.t_Motor_Eff.Text = "0.8"
+                             ' The new-motor boxes stay as Add left them, empty.
                              Ui.Press(aux.OK_Button)
+                             Assert.Equal(DialogResult.OK, aux.DialogResult)
                          End Sub)
 
             Dim restarted As New Main_window

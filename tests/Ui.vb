@@ -46,7 +46,7 @@ Public Module Ui
                                                answer(f)
                                            Catch ex As Exception
                                                failure = ex
-                                               f.Close()
+                                               f.DialogResult = DialogResult.Cancel
                                            End Try
                                        End If
                                    Next
