@@ -98,7 +98,7 @@ Partial Class Batt_form
         MsgBox("Clicked on redo" + Text)
     End Sub
     Public Sub ext_click()
-        Source_sel.import_data(Me)
+        If Source_sel.import_data(Me) Then Delete_Results()
     End Sub
 #End Region
 #Region "Localization"

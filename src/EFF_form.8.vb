@@ -339,7 +339,7 @@ Partial Public Class EFF_form
     End Sub
 
     Public Sub ext_click()
-        Source_sel.import_data(Me)
+        If Source_sel.import_data(Me) Then DeleteResults()
     End Sub
 
     ''' <summary>

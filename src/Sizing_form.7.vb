@@ -601,7 +601,7 @@ Partial Public Class Sizing_form
   End Sub
 
   Public Sub ext_click()
-    Source_sel.import_data(Me)
+    If Source_sel.import_data(Me) Then DeleteResults()
   End Sub
 
   Private Sub perc_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_Ropes_comp.Validated, t_weight_comp.Validated

@@ -39,34 +39,39 @@ Public Class Source_sel
     ''' <summary>
     ''' Data import into the active window target: on OK, each chosen group takes from the chosen
     ''' window the Text (and the Checked state of check and radio boxes) of the control with the
-    ''' same Name in the group with the same caption.
+    ''' same Name in the group with the same caption. Returns True when something was copied.
     ''' </summary>
-    Public Shared Sub import_data(ByVal target As Form)
+    Public Shared Function import_data(ByVal target As Form) As Boolean
         Try
             Using dialog As New Source_sel
-                If dialog.ShowDialog(Main_window) <> DialogResult.OK Or dialog.li_form_list.SelectedIndex = -1 Then Exit Sub
+                If dialog.ShowDialog(Main_window) <> DialogResult.OK Or dialog.li_form_list.SelectedIndex = -1 Then Exit Function
                 Dim source As Form = Main_window.MdiChildren(dialog.li_form_list.SelectedIndex)
                 For Each caption As String In dialog.li_data.SelectedItems
                     Dim to_group As Control = find_group(target, caption)
                     Dim from_group As Control = find_group(source, caption)
                     If to_group Is Nothing Or from_group Is Nothing Then Continue For
-                    For Each input As Control In inputs(to_group)
-                        Dim found() As Control = from_group.Controls.Find(input.Name, True)
-                        If found.Length = 0 Then Continue For
-                        If TypeOf input Is CheckBox Then
-                            CType(input, CheckBox).Checked = CType(found(0), CheckBox).Checked
-                        ElseIf TypeOf input Is RadioButton Then
-                            CType(input, RadioButton).Checked = CType(found(0), RadioButton).Checked
-                        Else
-                            input.Text = found(0).Text
-                        End If
+                    ' Copied twice: a choice that refills other lists, such as the series, may come
+                    ' after them in the group, and the second pass sets them from the refilled lists.
+                    For pass As Integer = 1 To 2
+                        For Each input As Control In inputs(to_group)
+                            Dim found() As Control = from_group.Controls.Find(input.Name, True)
+                            If found.Length = 0 Then Continue For
+                            import_data = True
+                            If TypeOf input Is CheckBox Then
+                                CType(input, CheckBox).Checked = CType(found(0), CheckBox).Checked
+                            ElseIf TypeOf input Is RadioButton Then
+                                CType(input, RadioButton).Checked = CType(found(0), RadioButton).Checked
+                            Else
+                                input.Text = found(0).Text
+                            End If
+                        Next
                     Next
                 Next
             End Using
         Catch ex As Exception
             MessageBox.Show("Error 1101: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
-    End Sub
+    End Function
 
     Private Shared Function find_group(ByVal parent As Control, ByVal caption As String) As Control
         For Each ctrl As Control In parent.Controls

@@ -541,7 +541,7 @@ Partial Public Class UPS_form
     End Sub
 
     Public Sub ext_click()
-        Source_sel.import_data(Me)
+        If Source_sel.import_data(Me) Then Delete_results()
     End Sub
 
 #End Region

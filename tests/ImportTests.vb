@@ -24,6 +24,7 @@ Public Class ImportTests
     <Fact>
     Public Sub Data_import_copies_the_chosen_groups_from_the_chosen_window_and_Cancel_copies_nothing()
         main.permissions.is_4707 = True
+        main.permissions.is_Save = True
         Dim sizing As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
         sizing.t_Car_Cap.Text = "800"
         sizing.t_Lift_acc.Text = "0.6"
@@ -46,6 +47,35 @@ Public Class ImportTests
         sizing.Activate()
         Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(eff, True, "Weight Characteristics"))
         Assert.Equal("6", sizing.t_Number_ropes.Text)
+
+        ' From a Series B window into a calculated Series A one: the series is set before the
+        ' lists that follow from it, and the old results go.
+        Dim series_b As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
+        series_b.cb_series.SelectedItem = "Series B"
+        series_b.cb_supply.SelectedItem = "400V"
+        series_b.cb_rating.SelectedItem = "Standard"
+        series_b.cb_Encoder.SelectedItem = "Incremental"
+        Dim series_a As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
+        series_a.cb_series.SelectedItem = "Series A"
+        series_a.cb_supply.SelectedItem = "400V"
+        series_a.cb_Encoder.SelectedItem = "EnDat"
+        series_a.cb_Diam_ropes.SelectedItem = 8D
+        series_a.bt_calculate.PerformClick()
+        Assert.Equal("A-4015", series_a.t_calc_inv.Text)
+        Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(series_b, True, "Inverter characteristics"))
+        Assert.Equal({"Series B", "400V", "Standard", "Incremental"}, {series_a.cb_series.SelectedItem, series_a.cb_supply.SelectedItem, series_a.cb_rating.SelectedItem, series_a.cb_Encoder.SelectedItem})
+        Assert.Equal("", series_a.t_calc_inv.Text)
+        Assert.Empty(Ui.Answering(Sub() series_a.bt_calculate.PerformClick()))
+        Assert.StartsWith("B-", series_a.t_calc_inv.Text)
+
+        ' Imported weights clear the counterweight they change, and a saved window asks on close.
+        sizing.cb_Diam_ropes.SelectedItem = 8D
+        Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(sizing, True, "Weight Characteristics"))
+        Assert.Equal("800", series_a.t_Car_Cap.Text)
+        Assert.Equal("", series_a.t_counter.Text)
+        Dim fresh As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
+        Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(sizing, True, "Weight Characteristics"))
+        Assert.Equal({"Would you like to save the data before closing?"}, Ui.Answering(Sub() fresh.Close()))
     End Sub
 
 End Class
