@@ -16,6 +16,8 @@ Partial Public Class Batt_form
             ' change_decimal on every call.
             If Main_window.decimal_point <> "." Then change_decimal()
             Adapt_UI()
+            ' Where a wider font makes these captions reach the boxes, the values stay on top.
+            t_IM_Mag.BringToFront() : t_IM_Curr_100.BringToFront()
             With group_lst
                 .Add(project_group.Text)
                 .Add(group_calc.Text)

@@ -66,7 +66,7 @@ Public Class Ke_calc_form
 
     Private Sub Ke_calc_form_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
-            t_Motor_speed.Text = t_Motor_speed.Text
+            ke_calc(Me, EventArgs.Empty)
 
             'Copy all settings from main window
             If Not (Main_window.decimal_point = ".") Then

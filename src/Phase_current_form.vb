@@ -98,6 +98,9 @@ Public Class Phase_current_form
 
                 Next
             End If
+            ' The results are computed from the boxes shown.
+            Current_rate_torque(Me, EventArgs.Empty)
+            Current_desired(Me, EventArgs.Empty)
 
             Adapt_UI()
 

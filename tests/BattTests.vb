@@ -38,6 +38,8 @@ Public Class BattTests
         Assert.False(batt.t_DC_Bus.Visible)
         Assert.True(batt.ch_sizing.Enabled And batt.ch_sizing.Checked)
         Assert.True(batt.Inv_group.Visible And batt.External_group.Visible)
+        ' The groups that code moves stay clear of those the designer placed.
+        Assert.DoesNotContain(batt.Results_group.Parent.Controls.OfType(Of GroupBox)(), Function(g) g IsNot batt.Results_group AndAlso g.Bounds.IntersectsWith(batt.Results_group.Bounds))
         batt.ch_sizing.Checked = False
         Assert.False(batt.Inv_group.Visible)
         batt.ch_sizing.Checked = True
@@ -115,6 +117,10 @@ Public Class BattTests
     <Fact>
     Public Sub Ke_and_phase_current_calculators_hand_their_result_back()
         Dim batt As Batt_form = Opened()
+        ' Accepted at once, each calculator hands back what belongs to the values it opens with.
+        Ui.Answering(Sub() batt.bt_calculate.PerformClick(), Sub(f) CType(f, Ke_calc_form).bt_accept.PerformClick())
+        ' 1000 * 260 V / 120 rpm.
+        Assert.Equal("2167", batt.t_Ke.Text)
         Ui.Answering(Sub() batt.bt_calculate.PerformClick(),
                      Sub(f)
                          Dim ke As Ke_calc_form = CType(f, Ke_calc_form)
@@ -125,6 +131,9 @@ Public Class BattTests
         Assert.Equal("2000", batt.t_Ke.Text)
 
         batt.Op_IM.Checked = True
+        Ui.Answering(Sub() batt.bt_calculate.PerformClick(), Sub(f) CType(f, Phase_current_form).bt_accept.PerformClick())
+        ' 4.52 A of torque current from 8.5 A and 7.2 A, at 150 %.
+        Assert.Equal(9.89D, Decimal.Parse(batt.t_Phase_Current.Text))
         Ui.Answering(Sub() batt.bt_calculate.PerformClick(),
                      Sub(f)
                          Dim phase As Phase_current_form = CType(f, Phase_current_form)
