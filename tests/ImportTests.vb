@@ -55,11 +55,7 @@ Public Class ImportTests
         series_b.cb_supply.SelectedItem = "400V"
         series_b.cb_rating.SelectedItem = "Standard"
         series_b.cb_Encoder.SelectedItem = "Incremental"
-        Dim series_a As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
-        series_a.cb_series.SelectedItem = "Series A"
-        series_a.cb_supply.SelectedItem = "400V"
-        series_a.cb_Encoder.SelectedItem = "EnDat"
-        series_a.cb_Diam_ropes.SelectedItem = 8D
+        Dim series_a As Sizing_form = SizingTests.Chosen()
         series_a.bt_calculate.PerformClick()
         Assert.Equal("A-4015", series_a.t_calc_inv.Text)
         Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(series_b, True, "Inverter characteristics"))

@@ -13,8 +13,8 @@ Public Class SizingTests
     ''' A Sizing window with the form's default lift and motor, and series A, 400 V, EnDat and
     ''' 8 mm ropes chosen.
     ''' </summary>
-    Private Function Chosen() As Sizing_form
-        Dim sizing As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
+    Friend Shared Function Chosen() As Sizing_form
+        Dim sizing As Sizing_form = Ui.Open(Of Sizing_form)(Ui.Main().SizingToolStripMenuItem)
         sizing.cb_series.SelectedItem = "Series A"
         sizing.cb_supply.SelectedItem = "400V"
         sizing.cb_Encoder.SelectedItem = "EnDat"
