@@ -104,6 +104,7 @@ Partial Public Class Batt_form
                 t_Ke.BackColor = t_peak_curr.BackColor
                 lb_V_1k.Location = New Point(248, 349) : lb_V_1k.Visible = True
                 'Remainder condition OFF
+                lb_PM_Current.Visible = False : t_PM_Current.Visible = False : lb_A_4.Visible = False
                 lb_PM_Des_Torque.Visible = False : t_PM_Des_Torque.Visible = False : lb_perc_5.Visible = False
                 lb_PM_Curr_Torque.Visible = False : t_PM_Curr_Torque.Visible = False : lb_A_5.Visible = False
                 lb_IM_Stat_res.Visible = False : t_IM_Stat_Res.Visible = False : lb_Ohm.Visible = False

@@ -40,6 +40,9 @@ Public Class BattTests
         Assert.True(batt.Inv_group.Visible And batt.External_group.Visible)
         ' The groups that code moves stay clear of those the designer placed.
         Assert.DoesNotContain(batt.Results_group.Parent.Controls.OfType(Of GroupBox)(), Function(g) g IsNot batt.Results_group AndAlso g.Bounds.IntersectsWith(batt.Results_group.Bounds))
+        ' In PM sizing the motor efficiency shows, with no other box over it.
+        Assert.True(batt.t_Motor_Eff.Visible)
+        Assert.DoesNotContain(batt.Motor_group.Controls.OfType(Of TextBox)(), Function(t) t IsNot batt.t_Motor_Eff AndAlso t.Visible AndAlso t.Bounds.IntersectsWith(batt.t_Motor_Eff.Bounds))
         batt.ch_sizing.Checked = False
         Assert.False(batt.Inv_group.Visible)
         batt.ch_sizing.Checked = True
