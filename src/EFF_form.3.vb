@@ -441,7 +441,7 @@ t_Motor_Cos_phi.KeyPress, t_Car_Cap.KeyPress, t_trips.KeyPress, _
 t_Shaft_height.KeyPress, _
 t_Lift_Speed.KeyPress, t_gear_car.KeyPress, _
 t_Motor_Cap.KeyPress, t_Shaft_eff.KeyPress, _
-t_door_drives_op.KeyPress, _
+t_door_drives_op.KeyPress, t_light.KeyPress, t_controller.KeyPress, t_door_drives.KeyPress, t_brake.KeyPress, _
 t_Motor_Eff.KeyPress, t_Motor_speed.KeyPress, t_Motor_Volt.KeyPress, _
 t_Gear_motor.KeyPress, t_Lift_acc.KeyPress, t_nl_Energy.KeyPress, _
 t_25_energy.KeyPress, t_50_energy.KeyPress, t_75_energy.KeyPress, _

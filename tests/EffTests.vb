@@ -158,7 +158,11 @@ Public Class EffTests
         Assert.Contains(opened.t_energy_year.Text, text)
         Assert.Empty(Ui.Previewed())
 
-        opened.ch_OFF.Checked = False
+        ' A stand-by load refuses a letter; a digit typed there clears the results and makes close ask.
+        Assert.False(Ui.Typed(opened.t_light, "x"c))
+        Assert.Equal(eff.t_stby_demand.Text, opened.t_stby_demand.Text)
+        Assert.True(Ui.Typed(opened.t_light, "5"c))
+        Assert.Equal("", opened.t_stby_demand.Text)
         Assert.Equal({"Would you like to save the changes?"}, Ui.Answering(Sub() opened.Close()))
         Assert.False(opened.IsDisposed)
         IO.File.Delete(file)

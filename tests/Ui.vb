@@ -135,6 +135,15 @@ Public Module Ui
         GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
         Return Not e.Cancel
     End Function
+
+    ''' <summary>
+    ''' Types a key into a box as the keyboard reaches its KeyPress handlers; returns False when the box refuses it.
+    ''' </summary>
+    Public Function Typed(ByVal box As Control, ByVal key As Char) As Boolean
+        Dim e As New KeyPressEventArgs(key)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
+        Return Not e.Handled
+    End Function
     ''' <summary>
     ''' File > Print Preview of the active window; returns the message boxes it showed.
     ''' </summary>
