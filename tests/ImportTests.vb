@@ -25,6 +25,7 @@ Public Class ImportTests
     Public Sub Data_import_copies_the_chosen_groups_from_the_chosen_window_and_Cancel_copies_nothing()
         main.permissions.is_4707 = True
         main.permissions.is_Save = True
+        main.permissions.is_Ratings = True
         Dim sizing As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
         sizing.t_Car_Cap.Text = "800"
         sizing.t_Lift_acc.Text = "0.6"
@@ -56,6 +57,7 @@ Public Class ImportTests
         series_b.cb_rating.SelectedItem = "Standard"
         series_b.cb_Encoder.SelectedItem = "Incremental"
         Dim series_a As Sizing_form = SizingTests.Chosen()
+        series_a.cb_rating.SelectedItem = "Speed 1.6m/s"
         series_a.bt_calculate.PerformClick()
         Assert.Equal("A-4015", series_a.t_calc_inv.Text)
         Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(series_b, True, "Inverter characteristics"))
@@ -72,6 +74,16 @@ Public Class ImportTests
         Dim fresh As Sizing_form = Ui.Open(Of Sizing_form)(main.SizingToolStripMenuItem)
         Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(sizing, True, "Weight Characteristics"))
         Assert.Equal({"Would you like to save the data before closing?"}, Ui.Answering(Sub() fresh.Close()))
+
+        ' At 1.6 m/s and above the window locks its rating, and the import leaves it so.
+        Dim fast As Sizing_form = SizingTests.Chosen()
+        fast.t_Lift_Speed.Text = "1.75"
+        Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(series_b, True, "Inverter characteristics"))
+        Assert.Equal("Speed 1.6m/s", fast.cb_rating.SelectedItem)
+        Assert.False(fast.cb_rating.Enabled)
+        Assert.Empty(Ui.Answering(Sub() fast.bt_calculate.PerformClick()))
+        ' B-4012 at that rating: 9.6 A (12 A at the Standard rating).
+        Assert.Equal(9.6D, Decimal.Parse(fast.t_inv_rated.Text))
     End Sub
 
 End Class
