@@ -56,6 +56,9 @@ Public Class Aux_data_form
 
             Populates_ropes()
             populates_sheaves()
+            ' The grids too show the copy, not what an earlier opening left in them.
+            cb_group_sel_SelectedIndexChanged(sender, e)
+            cb_sh_group_sel_SelectedIndexChanged(sender, e)
             ' Adapt_ui runs after the grids are filled and replaces the designer captions with
             ' strings from WinFormStrings.
             Adapt_ui()

@@ -172,6 +172,9 @@ Public Class MainWindowTests
                              Ui.Press(aux.bt_add)
                              aux.cb_group_sel.SelectedItem = "Compact"
                              Edit(aux.dg_ropes, 1, "9.9")
+                             aux.TabControl1.SelectedTab = aux.Sheave_tab
+                             aux.cb_sh_group_sel.SelectedItem = "Gearless"
+                             Edit(aux.dg_sheaves, 0, "444", 2)
                              Ui.Press(aux.Cancel_Button)
                          End Sub)
             Assert.DoesNotContain(main.ext_db.rope_lst, Function(r) r.name = "Cancelled ropes")
@@ -182,6 +185,9 @@ Public Class MainWindowTests
                              Dim aux As Aux_data_form = CType(f, Aux_data_form)
                              Assert.Equal(main.ext_db.motor_lst.Count, aux.DG_motors.RowCount)
                              Assert.DoesNotContain("Cancelled ropes", aux.cb_group_sel.Items.Cast(Of String)())
+                             ' Nor do the grids show what the cancelled opening left in them.
+                             Assert.DoesNotContain(aux.dg_ropes.Rows.Cast(Of DataGridViewRow)(), Function(r) Convert.ToString(r.Cells(1).Value) = "9.9")
+                             Assert.DoesNotContain(aux.dg_sheaves.Rows.Cast(Of DataGridViewRow)(), Function(r) Convert.ToString(r.Cells(0).Value) = "444")
                              aux.TabControl1.SelectedTab = aux.Motor_Tab
                              aux.ActiveControl = aux.t_brand
                              aux.t_brand.Text = "Test brand"
@@ -208,6 +214,8 @@ Public Class MainWindowTests
                              aux.TabControl1.SelectedTab = aux.Sheave_tab
                              aux.t_sh_add.Text = "Test sheaves"
                              Ui.Press(aux.bt_sh_add)
+                             aux.cb_sh_group_sel.SelectedItem = "Gearless"
+                             Edit(aux.dg_sheaves, 1, "0.25")
                              ' The new-motor boxes stay as Add left them, empty.
                              Ui.Press(aux.OK_Button)
                              Assert.Equal(DialogResult.OK, aux.DialogResult)
@@ -222,6 +230,9 @@ Public Class MainWindowTests
             Assert.Equal(0.3D, db.rope_lst.Find(Function(r) r.name = "Test ropes").weight(9))
             Assert.DoesNotContain(db.rope_lst, Function(r) r.name = "Compact")
             Assert.Contains(db.sheave_lst, Function(s) s.name = "Test sheaves")
+            Dim gearless As sheave_fam = db.sheave_lst.Find(Function(s) s.name = "Gearless")
+            Assert.Equal({240D, 320D, 400D}, gearless.d_lst.Select(Function(d) d.diam))
+            Assert.Equal(0.25D, gearless.inertia(240))
         Finally
             File.WriteAllText(file_path, shipped)
             main.ext_db = CType(New Xml.Serialization.XmlSerializer(GetType(aux_data)).Deserialize(New StringReader(shipped)), aux_data)
@@ -229,10 +240,10 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>
-    ''' Types a value into a cell of the first row of the grid, as a user does.
+    ''' Types a value into a cell of the grid, in its first row unless another is given, as a user does.
     ''' </summary>
-    Private Shared Sub Edit(ByVal grid As DataGridView, ByVal column As Integer, ByVal value As String)
-        grid.CurrentCell = grid.Rows(0).Cells(column)
+    Private Shared Sub Edit(ByVal grid As DataGridView, ByVal column As Integer, ByVal value As String, Optional ByVal row As Integer = 0)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
         grid.BeginEdit(True)
         grid.EditingControl.Text = value
         grid.EndEdit()
