@@ -601,7 +601,11 @@ Partial Public Class Sizing_form
   End Sub
 
   Public Sub ext_click()
-    If Source_sel.import_data(Me) Then DeleteResults()
+    If Source_sel.import_data(Me) Then
+      ' The rating follows the imported speed, as when the user leaves the speed box.
+      t_Lift_Speed_TextChanged(Me, EventArgs.Empty)
+      DeleteResults()
+    End If
   End Sub
 
   Private Sub perc_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_Ropes_comp.Validated, t_weight_comp.Validated

@@ -39,8 +39,7 @@ Public Class Source_sel
     ''' <summary>
     ''' Data import into the active window target: on OK, each chosen group takes from the chosen
     ''' window the Text (and the Checked state of check and radio boxes) of the control with the
-    ''' same Name in the group with the same caption; a box the target has disabled, as a user
-    ''' cannot type into it, is left. Returns True when something was copied.
+    ''' same Name in the group with the same caption. Returns True when something was copied.
     ''' </summary>
     Public Shared Function import_data(ByVal target As Form) As Boolean
         Try
@@ -56,7 +55,7 @@ Public Class Source_sel
                     For pass As Integer = 1 To 2
                         For Each input As Control In inputs(to_group)
                             Dim found() As Control = from_group.Controls.Find(input.Name, True)
-                            If found.Length = 0 Or Not input.Enabled Then Continue For
+                            If found.Length = 0 Then Continue For
                             import_data = True
                             If TypeOf input Is CheckBox Then
                                 CType(input, CheckBox).Checked = CType(found(0), CheckBox).Checked

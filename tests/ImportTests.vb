@@ -84,6 +84,30 @@ Public Class ImportTests
         Assert.Empty(Ui.Answering(Sub() fast.bt_calculate.PerformClick()))
         ' B-4012 at that rating: 9.6 A (12 A at the Standard rating).
         Assert.Equal(9.6D, Decimal.Parse(fast.t_inv_rated.Text))
+        ' With a slower source's speed the source's rating is taken and free again.
+        Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(series_b, True, "Lift Characteristics", "Inverter characteristics"))
+        Assert.Equal("Standard", fast.cb_rating.SelectedItem)
+        Assert.True(fast.cb_rating.Enabled)
+        Assert.Empty(Ui.Answering(Sub() fast.bt_calculate.PerformClick()))
+        Assert.Equal(12D, Decimal.Parse(fast.t_inv_rated.Text))
+        ' An imported fast speed alone locks the rating as leaving the speed box does.
+        series_b.t_Lift_Speed.Text = "1.75"
+        Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(series_b, True, "Lift Characteristics"))
+        Assert.Equal("Speed 1.6m/s", fast.cb_rating.SelectedItem)
+        Assert.False(fast.cb_rating.Enabled)
+
+        ' Energy: the operation loads, which a new window on Measured disables, come with the
+        ' Calculated method although their group is listed before it.
+        Dim calculated As EFF_form = Ui.Open(Of EFF_form)(main.VDI4707WindowToolStripMenuItem)
+        calculated.rb_calculated.Checked = True
+        calculated.t_light_op.Text = "60"
+        calculated.t_controller_op.Text = "120"
+        calculated.t_door_drives_op.Text = "150"
+        calculated.t_brake_op.Text = "50"
+        Dim target As EFF_form = Ui.Open(Of EFF_form)(main.VDI4707WindowToolStripMenuItem)
+        Ui.Answering(Sub() main.ButtonToolStripButton.PerformClick(), Choosing(calculated, True, target.External_group.Text, target.group_method.Text))
+        Assert.True(target.rb_calculated.Checked)
+        Assert.Equal({"60", "120", "150", "50"}, {target.t_light_op.Text, target.t_controller_op.Text, target.t_door_drives_op.Text, target.t_brake_op.Text})
     End Sub
 
 End Class
