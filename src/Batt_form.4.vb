@@ -385,9 +385,9 @@ Partial Public Class Batt_form
                 t_Motor_Volt.Text = .Motor_voltage.ToString("F2")
                 t_Motor_Amp.Text = .Motor_current.ToString("F2")
                 t_Motor_Cos_phi.Text = .Motor_cos_phi.ToString("F2")
-                ' "F2" rounds to two decimals, so the default inertia of 0.022 is shown as "0.02"
-                ' and is stored as 0.02 on the next store_data. The pole fields use "F0".
-                t_Motor_inertia.Text = .Motor_inertia.ToString("F2")
+                ' Written without a format so that values such as the default inertia of 0.022
+                ' keep all their decimals on the next store_data. The pole fields use "F0".
+                t_Motor_inertia.Text = .Motor_inertia.ToString()
                 t_Motor_Eff.Text = .Motor_eff.ToString("F2")
                 t_Motor_speed.Text = .Motor_Speed.ToString("F2")
                 t_light_op.Text = .Light_cons.ToString("F2")

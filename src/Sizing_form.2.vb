@@ -326,7 +326,7 @@ Partial Public Class Sizing_form
         t_Motor_Volt.Text = .Motor_voltage.ToString("f2")
         t_Motor_Amp.Text = .Motor_current.ToString("f2")
         t_Motor_Cos_phi.Text = .Motor_cos_phi.ToString("f2")
-        t_Motor_inertia.Text = .Motor_inertia.ToString("f2")
+        t_Motor_inertia.Text = .Motor_inertia.ToString()
         t_Motor_Eff.Text = .Motor_eff.ToString("f2")
         t_Motor_speed.Text = .Motor_Speed.ToString("f2")
         check_gearless.Checked = .Gearless

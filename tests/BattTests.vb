@@ -172,6 +172,7 @@ Public Class BattTests
         batt.t_brake_op.Text = "180"
         batt.check_gearless.Checked = False
         batt.t_Gear_motor.Text = "20"
+        batt.t_Motor_inertia.Text = "0.022"
         batt.bt_calc.PerformClick()
         Ui.Answering(Sub() main.SaveAsToolStripMenuItem.PerformClick(), Ui.Naming(file))
 
@@ -180,6 +181,7 @@ Public Class BattTests
         Assert.NotSame(batt, opened)
         Assert.True(opened.rb_DC_voltage.Checked And opened.ch_sizing.Checked)
         Assert.Equal(20D, Decimal.Parse(opened.t_Gear_motor.Text))
+        Assert.Equal(0.022D, Decimal.Parse(opened.t_Motor_inertia.Text))
         Assert.Equal({250D, 400D, 180D}, {opened.t_controller_op, opened.t_door_drives_op, opened.t_brake_op}.Select(Function(t) Decimal.Parse(t.Text)))
         Assert.Equal(batt.t_rescue_time.Text, opened.t_rescue_time.Text)
         opened.cb_Inv.SelectedItem = "A-4015"
