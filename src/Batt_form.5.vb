@@ -311,17 +311,20 @@ Partial Public Class Batt_form
                     Dim serializer As New XmlSerializer(GetType(Batt_data))
 
                     'salvo con crittografia
-                    Dim fs As New FileStream(tmp_path, FileMode.Create, FileAccess.Write)
-                    Dim DES As New DESCryptoServiceProvider
+                    Using fs As New FileStream(tmp_path, FileMode.Create, FileAccess.Write)
+                    Using DES As New DESCryptoServiceProvider
                     Dim desencrypt As ICryptoTransform
                     DES.Key = byteKey
                     DES.IV = byteIV
                     desencrypt = DES.CreateEncryptor()
-                    Dim cryptostream As New CryptoStream(fs, desencrypt, CryptoStreamMode.Write)
+                    Using cryptostream As New CryptoStream(fs, desencrypt, CryptoStreamMode.Write)
                     serializer.Serialize(cryptostream, internal_data)
                     fs.Flush()
                     cryptostream.FlushFinalBlock()
                     fs.Close()
+                    End Using
+                    End Using
+                    End Using
 
                     index = InStr(Me.Text, "-")
                     If index <> 0 Then
@@ -347,17 +350,20 @@ Partial Public Class Batt_form
                 Dim serializer As New XmlSerializer(GetType(Batt_data))
 
                 'salvo con crittografia
-                Dim fs As New FileStream(old_path, FileMode.Create, FileAccess.Write)
-                Dim DES As New DESCryptoServiceProvider
+                Using fs As New FileStream(old_path, FileMode.Create, FileAccess.Write)
+                Using DES As New DESCryptoServiceProvider
                 Dim desencrypt As ICryptoTransform
                 DES.Key = byteKey
                 DES.IV = byteIV
                 desencrypt = DES.CreateEncryptor()
-                Dim cryptostream As New CryptoStream(fs, desencrypt, CryptoStreamMode.Write)
+                Using cryptostream As New CryptoStream(fs, desencrypt, CryptoStreamMode.Write)
                 serializer.Serialize(cryptostream, internal_data)
                 fs.Flush()
                 cryptostream.FlushFinalBlock()
                 fs.Close()
+                End Using
+                End Using
+                End Using
 
                 saved = True
             End If
@@ -374,19 +380,22 @@ Partial Public Class Batt_form
             Dim deserializer As New XmlSerializer(GetType(Batt_data))
 
             'carico con decrittografia
-            Dim fs As New FileStream(load_path, FileMode.Open, FileAccess.Read)
-            Dim des As New DESCryptoServiceProvider
+            Using fs As New FileStream(load_path, FileMode.Open, FileAccess.Read)
+            Using des As New DESCryptoServiceProvider
             Dim desdecrypt As ICryptoTransform
             des.Key = byteKey
             des.IV = byteIV
             desdecrypt = des.CreateDecryptor()
-            Dim cryptostream As New CryptoStream(fs, desdecrypt, CryptoStreamMode.Read)
+            Using cryptostream As New CryptoStream(fs, desdecrypt, CryptoStreamMode.Read)
             Dim reader_settings As New XmlReaderSettings
             reader_settings.DtdProcessing = DtdProcessing.Prohibit
             reader_settings.XmlResolver = Nothing
             Dim reader As XmlReader = XmlReader.Create(cryptostream, reader_settings)
             internal_data = CType(deserializer.Deserialize(reader), Batt_data)
+            End Using
             fs.Close()
+            End Using
+            End Using
 
             index = InStr(Me.Text, "-")
             If index <> 0 Then
