@@ -323,6 +323,7 @@ Partial Class Batt_form
                 t_Sheave_inertia.Text = age.inertia.ToString("F2")
                 Delete_Results()
             End If
+            sel_form.Dispose()
         Catch ex As Exception
             MessageBox.Show("Error 430: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
