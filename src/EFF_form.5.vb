@@ -127,7 +127,7 @@ Partial Public Class EFF_form
             e.Graphics.MeasureString(lb_address.Text & ": " & t_address.Text, font8regular, New SizeF(r01.Width, 500), New StringFormat, length, height)
 
 
-            r03 = New Rectangle(r01.Right, line_pos + 2 + Math.Max(1, Math.Max(height, cont_height)) * font8regularHeight, (e.MarginBounds.Right - left_pos - 1) / 2, 500)
+            r03 = New Rectangle(r01.Right, r01.Top, (e.MarginBounds.Right - left_pos - 1) / 2, 500)
             e.Graphics.DrawString(lb_city.Text & ": " & t_city.Text, font8regular, Brushes.Black, r03)
             e.Graphics.MeasureString(lb_city.Text & ": " & t_city.Text, font8regular, New SizeF(r03.Width, 500), New StringFormat, length, cont_height)
 
@@ -925,7 +925,7 @@ Partial Public Class EFF_form
 
             If cont_length < e.PageBounds.Bottom And cont_length < logo.Top Then
                 e.Graphics.DrawString(Message_16 & " " & t_usage.Text & " " & Message_17, font8bold, Brushes.Black, New Rectangle(col1_start, cont_length, col2_end - col1_start, 5000))
-                e.Graphics.MeasureString(Message_16 & " " & t_usage.Text & " " & Message_17, font8regular, New SizeF(col2_end - col1_start, 500), New StringFormat, length, height)
+                e.Graphics.MeasureString(Message_16 & " " & t_usage.Text & " " & Message_17, font8bold, New SizeF(col2_end - col1_start, 500), New StringFormat, length, height)
 
             End If
 
@@ -964,14 +964,14 @@ Partial Public Class EFF_form
             ' One extra line separates the label under the images from the text above.
             cont_vol_line = cont_vol_line + font8regularHeight
 
-            If cont_vol_line < e.PageBounds.Bottom And cont_length < logo.Top Then
+            If cont_vol_line < e.PageBounds.Bottom And cont_vol_line < logo.Top Then
                 e.Graphics.DrawString(message_20 & ":", font8regular, Brushes.Black, New Rectangle(col3_end, cont_vol_line, e.MarginBounds.Right - col3_end, 5000))
                 e.Graphics.MeasureString(message_20 & ":", font8regular, New SizeF(e.MarginBounds.Right - col3_end, 500), New StringFormat, length, height)
             End If
 
             cont_vol_line = cont_vol_line + (font8regularHeight * Math.Max(height, 1))
 
-            If cont_vol_line < e.PageBounds.Bottom And cont_length < logo.Top Then
+            If cont_vol_line < e.PageBounds.Bottom And cont_vol_line < logo.Top Then
                 e.Graphics.DrawString(t_energy_year.Text & " " & lb_kWh.Text, font8bold, Brushes.Black, New Rectangle(col3_end, cont_vol_line, e.MarginBounds.Right - col3_end, 5000))
                 e.Graphics.MeasureString(t_energy_year.Text & " " & lb_kWh.Text, font8bold, New SizeF(e.MarginBounds.Right - col3_end, 500), New StringFormat, length, height)
             End If
