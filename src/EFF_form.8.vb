@@ -226,9 +226,9 @@ Partial Public Class EFF_form
                     ' once.
                     If cb_Diam_ropes.Items.Contains(element.diam) = False Then cb_Diam_ropes.Items.Add(element.diam)
                 Next
+                DeleteResults()
             End If
             popup.Dispose()
-            DeleteResults()
         Catch ex As Exception
             MessageBox.Show("Error 532: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -252,6 +252,7 @@ Partial Public Class EFF_form
                 t_Sheave_inertia.Text = sh.inertia.ToString("F2")
                 DeleteResults()
             End If
+            popup.Dispose()
         Catch ex As Exception
             MessageBox.Show("Error 533: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
