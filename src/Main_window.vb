@@ -147,9 +147,10 @@ Public Class Main_window
 
     Private Sub Read_Ext_Data()
         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(internal_data))
-        Dim Filestr As New System.IO.FileStream(Application.StartupPath & "\test_ext_data.xml", IO.FileMode.Open)
+        Dim Filestr As System.IO.FileStream = Nothing
         Dim DES As New System.Security.Cryptography.DESCryptoServiceProvider
         Try
+            Filestr = New System.IO.FileStream(Application.StartupPath & "\test_ext_data.xml", IO.FileMode.Open)
             DES.Key = byteKey
             DES.IV = byteIV
 
@@ -165,21 +166,26 @@ Public Class Main_window
 
         Catch ex As Exception
             MessageBox.Show("Error 101: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If Filestr IsNot Nothing Then Filestr.Close()
+            DES.Clear()
         End Try
 
     End Sub
 
     Private Sub Read_Ext_db()
         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(aux_data))
-        Dim Filestr As New System.IO.FileStream(Application.StartupPath & "\ext_db.xml", IO.FileMode.Open)
+        Dim Filestr As System.IO.FileStream = Nothing
 
         Try
-
+            Filestr = New System.IO.FileStream(Application.StartupPath & "\ext_db.xml", IO.FileMode.Open)
             ext_db = serializer.Deserialize(Filestr)
             Filestr.Close()
 
         Catch ex As Exception
             MessageBox.Show("Error 102: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If Filestr IsNot Nothing Then Filestr.Close()
         End Try
     End Sub
 
