@@ -150,6 +150,7 @@ Public Class Opt_Form
                 My.Settings.Floating_fact = Get_decimal(t_float.Text)
                 My.Settings.margin = Get_decimal(t_marg.Text)
             End If
+            My.Settings.Floor_time = Get_decimal(t_floor.Text)
 
             Me.Close()
         Catch ex As Exception

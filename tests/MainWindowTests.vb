@@ -113,9 +113,12 @@ Public Class MainWindowTests
                      Sub(f)
                          Dim opt As Opt_Form = CType(f, Opt_Form)
                          opt.t_pass.Text = "1234-5678"
+                         opt.t_floor.Text = "12"
                          opt.OK_Button.PerformClick()
                      End Sub)
         Assert.NotEqual("1234-5678", MySettings.Default.Password)
+        Assert.Equal(12D, MySettings.Default.Floor_time)
+        MySettings.Default.Floor_time = 10D
         Ui.Answering(Sub() main.OptionsToolStripMenuItem.PerformClick(),
                      Sub(f)
                          Dim opt As Opt_Form = CType(f, Opt_Form)
