@@ -342,13 +342,15 @@ Partial Public Class EFF_form
 
             mySerializer = New XmlSerializer(GetType(energy_data))
             myfilestream = New FileStream(load_path, FileMode.Open, FileAccess.Read)
-            ' The following line provides a DESCryptoServiceProvider for the program
-            Dim myDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider
+            Using myfilestream
+                ' The following line provides a DESCryptoServiceProvider for the program
+                Dim myDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider
 
-            certalg = myDESprovider.CreateDecryptor(byteKey, byteIV)
-            certstore = New CryptoStream(myfilestream, certalg, CryptoStreamMode.Read)
-            deserializeData = CType(mySerializer.Deserialize(certstore), energy_data)
-            myfilestream.Close()
+                certalg = myDESprovider.CreateDecryptor(byteKey, byteIV)
+                certstore = New CryptoStream(myfilestream, certalg, CryptoStreamMode.Read)
+                deserializeData = CType(mySerializer.Deserialize(certstore), energy_data)
+                myfilestream.Close()
+            End Using
 
             ' Change the path:
             returned_data = InStr(Me.Text, "-")

@@ -216,14 +216,15 @@ Partial Public Class Sizing_form
         ' Loads file
         Try
             Dim x As New XmlSerializer(GetType(Sizing_Data))
-            Dim TextFileStream As New System.IO.FileStream(load_path, FileMode.Open, FileAccess.Read)
-            Dim des As ICryptoTransform = (New DESCryptoServiceProvider() With {
-                .Key = byteKey,
-                .IV = byteIV
-            }).CreateDecryptor
-            Dim cs As New CryptoStream(TextFileStream, des, CryptoStreamMode.Read)
-            internal_data = CType(x.Deserialize(cs), Sizing_Data)
-            TextFileStream.Close()
+            Using TextFileStream As New System.IO.FileStream(load_path, FileMode.Open, FileAccess.Read)
+                Dim des As ICryptoTransform = (New DESCryptoServiceProvider() With {
+                    .Key = byteKey,
+                    .IV = byteIV
+                }).CreateDecryptor
+                Dim cs As New CryptoStream(TextFileStream, des, CryptoStreamMode.Read)
+                internal_data = CType(x.Deserialize(cs), Sizing_Data)
+                TextFileStream.Close()
+            End Using
 
             Dim i As Integer
             i = InStr(Me.Text, "-")

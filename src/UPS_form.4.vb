@@ -241,12 +241,13 @@ Partial Public Class UPS_form
     Public Sub load_form(ByVal load_path As String)
         Try
             Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(ups_data))
-            Dim myFileStream As FileStream = New FileStream(load_path, FileMode.Open, FileAccess.Read)
-            Dim myDESCryptoProviderDecypt As New DESCryptoServiceProvider With {.Key = byteKey, .IV = byteIV}
-            Dim myDecryptor As ICryptoTransform = myDESCryptoProviderDecypt.CreateDecryptor()
-            Dim myCryptoStreamDecrypt = New CryptoStream(myFileStream, myDecryptor, CryptoStreamMode.Read)
-            internal_data = CType(mySerializer.Deserialize(myCryptoStreamDecrypt), ups_data)
-            myFileStream.Close()
+            Using myFileStream As FileStream = New FileStream(load_path, FileMode.Open, FileAccess.Read)
+                Dim myDESCryptoProviderDecypt As New DESCryptoServiceProvider With {.Key = byteKey, .IV = byteIV}
+                Dim myDecryptor As ICryptoTransform = myDESCryptoProviderDecypt.CreateDecryptor()
+                Dim myCryptoStreamDecrypt = New CryptoStream(myFileStream, myDecryptor, CryptoStreamMode.Read)
+                internal_data = CType(mySerializer.Deserialize(myCryptoStreamDecrypt), ups_data)
+                myFileStream.Close()
+            End Using
             Dim point1 As Integer
             point1 = InStr(Me.Text, "-")
             If point1 <> 0 Then
