@@ -293,9 +293,9 @@ Partial Public Class Sizing_form
 
                     .Shaft_load = ((1.2 * (.Car_weight + .Car_capacity + .Counter_Weight) / .roping) + (.Rope_Weight * (1 + (.Ropes_comp / 100))))
 
-                    ' Moving mass per roping times the sheave radius in m, since the diameter is
-                    ' in mm and divided by 2000.
-                    .Total_Inertia = ((.Counter_Weight + .Car_weight + .Car_capacity + (.Rope_Weight * (1 + (.Ropes_comp / 100)))) / .roping) * (.Sheave_diam / 2000)
+                    ' Moving mass per roping times the square of the sheave radius in m, since the
+                    ' diameter is in mm and divided by 2000.
+                    .Total_Inertia = ((.Counter_Weight + .Car_weight + .Car_capacity + (.Rope_Weight * (1 + (.Ropes_comp / 100)))) / .roping) * ((.Sheave_diam / 2000) ^ 2)
 
                     ' With high traffic, time_run = 1 drops the braking-run term and the divisor
                     ' becomes 1. Otherwise driving and braking runs are averaged over 2.

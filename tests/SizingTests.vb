@@ -51,6 +51,8 @@ Public Class SizingTests
         Assert.Equal(48D, Decimal.Parse(sizing.t_res_stock.Text))
         Assert.Equal(3750D, Decimal.Parse(sizing.t_res_power.Text))
         Assert.Equal(119.37D, Decimal.Parse(sizing.t_calc_speed.Text))
+        ' The moving masses per roping times the square of the sheave radius, in kg·m².
+        Assert.Equal(51.43D, Decimal.Parse(sizing.t_total_inertia.Text))
 
         Dim shown As Boolean = sizing.Add_Res_group.Visible
         sizing.bt_Show_Add.PerformClick()
