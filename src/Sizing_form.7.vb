@@ -248,6 +248,7 @@ Partial Public Class Sizing_form
         t_Sheave_inertia.Text = my_sheave_data.inertia.ToString("F2")
         DeleteResults()
       End If
+      my_form.Dispose()
 
     Catch exception As Exception
       MessageBox.Show("Error 225: " & exception.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
