@@ -435,7 +435,7 @@ Public Class inverter
         While c <= 5 And Not found
             ' When high is False, traffic class is ignored. When it is True, only slots marked
             ' High_traff qualify.
-            If Resistor(c).Available And Resistor(c).shaft_h >= shaft_height And Resistor(c).trips >= trips And (Not high Or (high And Resistor(c).High_traff)) Then
+            If Resistor(c).Available And Resistor(c).shaft_h >= shaft_height And Resistor(c).trips >= trips And Resistor(c).max_curr >= current And (Not high Or (high And Resistor(c).High_traff)) Then
                 found = True
             End If
             c += 1

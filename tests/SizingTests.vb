@@ -54,6 +54,12 @@ Public Class SizingTests
         ' The moving masses per roping times the square of the sheave radius, in kg·m².
         Assert.Equal(51.43D, Decimal.Parse(sizing.t_total_inertia.Text))
 
+        ' A 16 A motor still fits A-4015, but its resistors are rated for 15 A: none in stock.
+        sizing.t_Motor_Amp.Text = "16"
+        Assert.Empty(Ui.Answering(Sub() sizing.bt_calculate.PerformClick()))
+        Assert.Equal("A-4015", sizing.t_calc_inv.Text)
+        Assert.Equal("-", sizing.t_res_stock.Text)
+
         Dim shown As Boolean = sizing.Add_Res_group.Visible
         sizing.bt_Show_Add.PerformClick()
         Assert.NotEqual(shown, sizing.Add_Res_group.Visible)
