@@ -8,6 +8,15 @@ Partial Public Class UPS_form
     ''' </summary>
     Private Sub PrintDoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
 
+        ' Two-unit black pen for frames and bars.
+        Dim BarColor As Pen = Nothing
+
+        Dim fnt As Font = Nothing
+        Dim fnt2 As Font = Nothing
+        Dim fntb As Font = Nothing
+        Dim fntu As Font = Nothing
+        Dim sf As New StringFormat
+
         Try
 
             Dim leftMargin As Single
@@ -18,13 +27,6 @@ Partial Public Class UPS_form
             ' Number of lines the comments text fills.
             Dim I_h As Integer
             Dim I_text_h As Integer
-            ' Two-unit black pen for frames and bars.
-            Dim BarColor As Pen
-
-            Dim fnt As Font
-            Dim fnt2 As Font
-            Dim fntb As Font
-            Dim fntu As Font
 
             Dim rec_1 As Rectangle
             Dim rec_2 As Rectangle
@@ -114,7 +116,7 @@ Partial Public Class UPS_form
             ' This overload returns the characters fitted in I_temp and the lines used in lf_1.
             ' Only the line count is needed, to size the box. The width matches rec_3, so the
             ' count matches what DrawString wrapped.
-            e.Graphics.MeasureString(lb_project.Text & ": " & t_project.Text, fnt2, New SizeF((e.MarginBounds.Right - leftMargin) / 2, 500), New StringFormat, I_temp, lf_1)
+            e.Graphics.MeasureString(lb_project.Text & ": " & t_project.Text, fnt2, New SizeF((e.MarginBounds.Right - leftMargin) / 2, 500), sf, I_temp, lf_1)
             ' The date is measured before the customer box is built, because its width decides how
             ' wide that box can be.
             I_Wording = e.Graphics.MeasureString(t_date.Text, fnt2).Width
@@ -125,7 +127,7 @@ Partial Public Class UPS_form
             e.Graphics.DrawString(lb_customer.Text & ": " & t_customer.Text, fnt2, Brushes.Black, rec_4)
             ' Measured at rec_4.Width, the width after the date was taken off, so the count
             ' matches the wrapped text.
-            e.Graphics.MeasureString(lb_customer.Text & ": " & t_customer.Text, fnt2, New SizeF(rec_4.Width, 500), New StringFormat, I_temp, lf_2)
+            e.Graphics.MeasureString(lb_customer.Text & ": " & t_customer.Text, fnt2, New SizeF(rec_4.Width, 500), sf, I_temp, lf_2)
             ' Right-aligned so the date ends on the right margin, inside the gap left by rec_4.
             e.Graphics.DrawString(t_date.Text, fnt2, Brushes.Black, e.MarginBounds.Right - I_Wording, topMargin + 2)
 
@@ -151,7 +153,7 @@ Partial Public Class UPS_form
             ' The comments block starts directly below the project boxes, at their shared height,
             ' and spans the full printable width.
             e.Graphics.DrawString(lb_comments.Text & ": " & t_comments.Text, fnt2, Brushes.Black, rec_6)
-            e.Graphics.MeasureString(lb_comments.Text & ": " & t_comments.Text, fnt2, New SizeF(rec_6.Width, 500), New StringFormat, I_temp, I_h)
+            e.Graphics.MeasureString(lb_comments.Text & ": " & t_comments.Text, fnt2, New SizeF(rec_6.Width, 500), sf, I_temp, I_h)
             ' Sized after drawing, with a minimum of one line. rec_6.Bottom then becomes the top
             ' of the data section.
             rec_6.Height = Math.Max(I_h, 1) * I_text_h
@@ -212,7 +214,7 @@ Partial Public Class UPS_form
                 I_temp = e.Graphics.MeasureString(internal_data.Light_cons.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Light_cons.ToString("F2"), fnt2, Brushes.Black, col_1 - I_temp, row)
                 e.Graphics.DrawString(lb_light.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_temp - I_w, 5000))
-                e.Graphics.MeasureString(lb_light.Text & ":", fnt2, New SizeF(col_1 - I_temp - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_light.Text & ":", fnt2, New SizeF(col_1 - I_temp - I_w, 500), sf, I_temp, lf_1)
 
                 ' The right column follows the same pattern, with I_Result as the value's right
                 ' edge and col_2 as the caption's left edge. Inv_used has no unit label, so
@@ -220,7 +222,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Inv_used, fnt2).Width
                 e.Graphics.DrawString(internal_data.Inv_used, fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(internal_data.Inv_series & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(internal_data.Inv_series & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(internal_data.Inv_series & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             ' Advance by whichever column wrapped onto more lines, so the next row clears both
             ' captions.
@@ -233,13 +235,13 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Controller_cons.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Controller_cons.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_controller.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_controller.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_controller.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 e.Graphics.DrawString(lb_W_20.Text, fnt2, Brushes.Black, I_Result, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Stby_Losses.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Stby_Losses.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_stby_losses.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_stby_losses.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_stby_losses.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             row = row + I_text_h * Math.Max(lf_1, lf_2)
 
@@ -250,13 +252,13 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Doors_cons.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Doors_cons.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_door_drives.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_door_drives.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_door_drives.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 e.Graphics.DrawString(lb_W_21.Text, fnt2, Brushes.Black, I_Result, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Full_Losses.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Full_Losses.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_full_losses.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_full_losses.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_full_losses.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             row = row + I_text_h * Math.Max(lf_1, lf_2)
 
@@ -267,13 +269,13 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Brake_cons.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Brake_cons.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_brake.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_brake.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_brake.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 e.Graphics.DrawString(lb_A_20.Text, fnt2, Brushes.Black, I_Result, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Full_current.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Full_current.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_Full_current.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_Full_current.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_Full_current.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             row = row + I_text_h * Math.Max(lf_1, lf_2)
 
@@ -285,7 +287,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Active_cons.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Active_cons.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_Active_ext.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_Active_ext.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_Active_ext.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
             ' Only the left column is filled on this row, so only lf_1 sets the advance.
             row = row + I_text_h * lf_1
@@ -295,7 +297,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Phi_cos.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Phi_cos.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_ext_cos.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_ext_cos.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_ext_cos.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
             row = row + I_text_h * lf_1
 
@@ -305,7 +307,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Total_cons.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Total_cons.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_total_ext.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_total_ext.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_total_ext.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
 
             ' Move to combined section
@@ -327,22 +329,22 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Motor_Power.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Motor_Power.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_motor_power.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_motor_power.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_motor_power.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
-            row = row + I_text_h * Math.Max(lf_1, lf_2)
+            row = row + I_text_h * lf_2
 
             If row < e.PageBounds.Bottom And row < rec_1.Top Then
                 e.Graphics.DrawString(lb_kg_10.Text, fnt2, Brushes.Black, col_1, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Load_Mass.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Load_Mass.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_Load_mass.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_Load_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_Load_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 e.Graphics.DrawString(lb_A_30.Text, fnt2, Brushes.Black, I_Result, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Motor_Current.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Motor_Current.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_motor_current.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_motor_current.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_motor_current.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             row = row + I_text_h * Math.Max(lf_1, lf_2)
 
@@ -351,13 +353,13 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Car_Mass.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Car_Mass.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_car_mass.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_car_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_car_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 e.Graphics.DrawString(lb_perc_30.Text, fnt2, Brushes.Black, I_Result, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Motor_Eff.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Motor_Eff.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_motor_eff.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_motor_eff.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_motor_eff.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             row = row + I_text_h * Math.Max(lf_1, lf_2)
 
@@ -366,13 +368,13 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Rope_Mass.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Rope_Mass.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_rope_mass.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_rope_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_rope_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 ' No unit label is drawn at I_Result for Motor_PF.
                 I_Wording = e.Graphics.MeasureString(internal_data.Motor_PF.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Motor_PF.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_motor_PF.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_motor_PF.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_motor_PF.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             row = row + I_text_h * Math.Max(lf_1, lf_2)
 
@@ -381,7 +383,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Counter_Mass.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Counter_Mass.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_counter_mass.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_counter_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_counter_mass.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
             row = row + I_text_h * lf_1
 
@@ -390,7 +392,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Load_Move.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Load_Move.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_load_move.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_load_move.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_load_move.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 ' The UPS group heading shares this row with Load_Move, in the right column. The
                 ' right-hand rows that follow belong under it.
@@ -404,13 +406,13 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Shaft_Eff.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Shaft_Eff.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_shaft_eff.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_shaft_eff.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_shaft_eff.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 e.Graphics.DrawString(lb_perc_50.Text, fnt2, Brushes.Black, I_Result, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Overload_Capacity.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Overload_Capacity.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_Overload.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_Overload.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_Overload.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             row = row + I_text_h * Math.Max(lf_1, lf_2)
 
@@ -419,13 +421,13 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Gear_Eff.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Gear_Eff.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_gear_eff.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_gear_eff.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_gear_eff.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
 
                 e.Graphics.DrawString(lb_1.Text, fnt2, Brushes.Black, I_Result, row)
                 I_Wording = e.Graphics.MeasureString(internal_data.Max_CF.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Max_CF.ToString("F2"), fnt2, Brushes.Black, I_Result - I_Wording, row)
                 e.Graphics.DrawString(lb_max_CF.Text & ":", fnt2, Brushes.Black, New Rectangle(col_2, row, I_Result - I_Wording - col_2, 5000))
-                e.Graphics.MeasureString(lb_max_CF.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), New StringFormat, I_temp, lf_2)
+                e.Graphics.MeasureString(lb_max_CF.Text & ":", fnt2, New SizeF(I_Result - I_Wording - col_2, 500), sf, I_temp, lf_2)
             End If
             ' The added line leaves a blank line before the time section heading.
             row = row + I_text_h * (Math.Max(lf_1, lf_2) + 1)
@@ -440,7 +442,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Rated_Speed.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Rated_Speed.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_Nominal_speed.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_Nominal_speed.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_Nominal_speed.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
             row = row + I_text_h * lf_1
 
@@ -449,7 +451,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Floor_Distance.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Floor_Distance.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_floor_level.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_floor_level.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_floor_level.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
             row = row + I_text_h * lf_1
 
@@ -458,7 +460,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.Emcy_speed.ToString("F2"), fnt2).Width
                 e.Graphics.DrawString(internal_data.Emcy_speed.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_emcy_speed.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_emcy_speed.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_emcy_speed.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
             row = row + I_text_h * lf_1
 
@@ -469,7 +471,7 @@ Partial Public Class UPS_form
                 I_Wording = e.Graphics.MeasureString(internal_data.ON_time.ToString("F2"), fntb).Width
                 e.Graphics.DrawString(internal_data.ON_time.ToString("F2"), fntb, Brushes.Black, col_1 - I_Wording, row)
                 e.Graphics.DrawString(lb_ON_time.Text & ":", fntb, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                e.Graphics.MeasureString(lb_ON_time.Text & ":", fntb, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                e.Graphics.MeasureString(lb_ON_time.Text & ":", fntb, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
             End If
             row = row + I_text_h * (lf_1 + 1)
 
@@ -507,7 +509,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(YorN, fnt2).Width
                     e.Graphics.DrawString(YorN, fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(ch_In_Load.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(ch_In_Load.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(ch_In_Load.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -516,7 +518,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Hoisting_Current.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Hoisting_Current.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_Hoisting_cur.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_Hoisting_cur.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_Hoisting_cur.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -525,7 +527,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Hoisting_Power.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Hoisting_Power.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_hoisting_W.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_hoisting_W.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_hoisting_W.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -534,7 +536,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Mech_Power.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Mech_Power.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_Mec_power.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_Mec_power.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_Mec_power.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -543,7 +545,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Gear_Loss.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Gear_Loss.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_Gear_losses.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_Gear_losses.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_Gear_losses.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -552,7 +554,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Motor_Loss.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Motor_Loss.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_Motor_losses.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_Motor_losses.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_Motor_losses.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -561,11 +563,13 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Inv_Loss.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Inv_Loss.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_Inv_Losses.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_Inv_Losses.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_Inv_Losses.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * (lf_1 + 1)
 
-                e.Graphics.DrawString(lb_drive_power.Text, fntu, Brushes.Black, I_w, row)
+                If row < e.PageBounds.Bottom And row < rec_1.Top Then
+                    e.Graphics.DrawString(lb_drive_power.Text, fntu, Brushes.Black, I_w, row)
+                End If
                 row = row + I_text_h
 
                 If ch_Reactor.Checked = True Then
@@ -578,7 +582,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(YorN, fnt2).Width
                     e.Graphics.DrawString(YorN, fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(ch_Reactor.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(ch_Reactor.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(ch_Reactor.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -587,7 +591,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.DC_React_mH.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.DC_React_mH.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_DC_React.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_DC_React.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_DC_React.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -596,7 +600,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Int_Induc.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Int_Induc.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_Internal_inductance.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_Internal_inductance.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_Internal_inductance.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -605,7 +609,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Dr_Act_Pow.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Dr_Act_Pow.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_act_Power.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_act_Power.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_act_Power.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -614,7 +618,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Min_Power.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Min_Power.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_Min_total_power.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_Min_total_power.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_Min_total_power.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -623,7 +627,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Uk_perc.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.Uk_perc.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_total_uk.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_total_uk.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_total_uk.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -632,7 +636,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.CF_drive.ToString("F2"), fnt2).Width
                     e.Graphics.DrawString(internal_data.CF_drive.ToString("F2"), fnt2, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_crest.Text & ":", fnt2, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_crest.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_crest.Text & ":", fnt2, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * lf_1
 
@@ -641,7 +645,7 @@ Partial Public Class UPS_form
                     I_Wording = e.Graphics.MeasureString(internal_data.Dr_Total_Pow.ToString("F2"), fntb).Width
                     e.Graphics.DrawString(internal_data.Dr_Total_Pow.ToString("F2"), fntb, Brushes.Black, col_1 - I_Wording, row)
                     e.Graphics.DrawString(lb_drive_total.Text & ":", fntb, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_drive_total.Text & ":", fntb, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_drive_total.Text & ":", fntb, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
                 row = row + I_text_h * (lf_1 + 1)
 
@@ -655,7 +659,7 @@ Partial Public Class UPS_form
                     ' lb_UPS_total.Text serves as both the section heading above and this row's
                     ' caption.
                     e.Graphics.DrawString(lb_UPS_total.Text & ":", fntb, Brushes.Black, New Rectangle(I_w, row, col_1 - I_Wording - I_w, 5000))
-                    e.Graphics.MeasureString(lb_UPS_total.Text & ":", fntb, New SizeF(col_1 - I_Wording - I_w, 500), New StringFormat, I_temp, lf_1)
+                    e.Graphics.MeasureString(lb_UPS_total.Text & ":", fntb, New SizeF(col_1 - I_Wording - I_w, 500), sf, I_temp, lf_1)
                 End If
 
             End If
@@ -663,6 +667,13 @@ Partial Public Class UPS_form
             ' Any exception while drawing, including one raised by store_data, ends the page with
             ' whatever was already drawn. The message is prefixed with "Error 300".
             MessageBox.Show("Error 300: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If BarColor IsNot Nothing Then BarColor.Dispose()
+            If fnt IsNot Nothing Then fnt.Dispose()
+            If fnt2 IsNot Nothing Then fnt2.Dispose()
+            If fntb IsNot Nothing Then fntb.Dispose()
+            If fntu IsNot Nothing Then fntu.Dispose()
+            sf.Dispose()
         End Try
     End Sub
 
