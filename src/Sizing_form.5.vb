@@ -206,20 +206,20 @@ Partial Public Class Sizing_form
                     .gear_ratio = .Gear_motor / .Gear_car
                     .Calc_Motor_speed = (.gear_ratio * .roping * .Lift_speed * 60) / (.Sheave_diam * Math.PI / 1000)
 
-                    Dim Motor_Rated_speed As Decimal
+                    Dim Motor_angular_acc As Decimal
                     Dim Motor_Rated_angular_speed As Decimal
 
-                    ' Despite its name, Motor_Rated_speed holds angular acceleration in rad/s²:
-                    ' rated angular speed divided by the acceleration time. For example, 151.8
+                    ' Motor_angular_acc is the angular acceleration in rad/s²: rated angular
+                    ' speed divided by the acceleration time. For example, 151.8
                     ' rad/s over 2 s gives 75.9 rad/s².
                     Motor_Rated_angular_speed = 2 * Math.PI * .Calc_Motor_speed / 60
-                    Motor_Rated_speed = Motor_Rated_angular_speed / .Acc_Car_time
+                    Motor_angular_acc = Motor_Rated_angular_speed / .Acc_Car_time
 
                     .total_load = .Counter_Weight + .Car_capacity + .Rope_Weight * (1 + (.Ropes_comp / 100)) + .Car_weight
-                    .motor_acc_torque = .Motor_inertia * Motor_Rated_speed
-                    .gear_acc_torque = .Gear_inertia * Motor_Rated_speed
-                    .sheave_torque_acc = .Sheave_inertia / (.gear_ratio ^ 2) * Motor_Rated_speed / .Gear_eff
-                    .sheave_torque_dec = (.Sheave_inertia / (.gear_ratio ^ 2)) * Motor_Rated_speed * .Gear_eff 'gear_eff not 1/gear_eff
+                    .motor_acc_torque = .Motor_inertia * Motor_angular_acc
+                    .gear_acc_torque = .Gear_inertia * Motor_angular_acc
+                    .sheave_torque_acc = .Sheave_inertia / (.gear_ratio ^ 2) * Motor_angular_acc / .Gear_eff
+                    .sheave_torque_dec = (.Sheave_inertia / (.gear_ratio ^ 2)) * Motor_angular_acc * .Gear_eff 'gear_eff not 1/gear_eff
                     .load_torque_acc = ((.total_load * .Lift_Acc * .Lift_speed) / (Motor_Rated_angular_speed * .Gear_eff * .Shaft_eff))
                     ' Dividing by ω/(ηg·ηs) multiplies by the efficiencies, so losses reduce the
                     ' deceleration torque, unlike the acceleration case above.
