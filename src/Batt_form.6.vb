@@ -10,7 +10,7 @@ Partial Public Class Batt_form
             Dim marginX As Single = e.MarginBounds.Left
             Dim marginY As Single
             Dim print_pen As New Pen(Color.Black, 2)
-            Dim trailx, traily, txtheig1, traiy As Integer
+            Dim chars_fitted, lines_left, lines_right, lines_comments As Integer
 
             ' This call runs before anything is read from internal_data. The values printed below
             ' therefore come from whatever state it leaves behind, so it must stay ahead of the
@@ -74,11 +74,11 @@ Partial Public Class Batt_form
 
             Dim value_project As Rectangle = New Rectangle(CInt(marginX), CInt(marginY + 2), CInt((e.MarginBounds.Right - marginX) / 2), 500)
             e.Graphics.DrawString(lb_project.Text & ": " & t_project.Text, print_font_det, Brushes.Black, value_project)
-            ' This MeasureString overload returns two counts, not a size: trailx gets the
-            ' characters that fit and traily gets the lines the text wraps to at this width.
-            ' trailx is never read. The line counts in traily and txtheig1 are what size the
-            ' header boxes and move text_top down for every row below.
-            e.Graphics.MeasureString(lb_project.Text & ": " & t_project.Text, print_font_det, New SizeF((e.MarginBounds.Right - marginX) / 2, 500), New StringFormat(), trailx, traily)
+            ' This MeasureString overload returns two counts, not a size: chars_fitted gets the
+            ' characters that fit and lines_left gets the lines the text wraps to at this width.
+            ' chars_fitted is never read. The line counts in lines_left and lines_right are what
+            ' size the header boxes and move text_top down for every row below.
+            e.Graphics.MeasureString(lb_project.Text & ": " & t_project.Text, print_font_det, New SizeF((e.MarginBounds.Right - marginX) / 2, 500), New StringFormat(), chars_fitted, lines_left)
 
             Dim textdate_length As Integer = e.Graphics.MeasureString(t_date.Text, print_font_det).Width
             ' The customer box runs from the page middle up to where the right-aligned date
@@ -88,7 +88,7 @@ Partial Public Class Batt_form
             e.Graphics.DrawString(lb_customer.Text & ": " & t_customer.Text, print_font_det, Brushes.Black, value_date)
             ' The customer text is measured at the same width as its box, so the line count
             ' matches the wrapping that DrawString produced.
-            e.Graphics.MeasureString(lb_customer.Text & ": " & t_customer.Text, print_font_det, New SizeF(value_date.Width, 500), New StringFormat(), trailx, txtheig1)
+            e.Graphics.MeasureString(lb_customer.Text & ": " & t_customer.Text, print_font_det, New SizeF(value_date.Width, 500), New StringFormat(), chars_fitted, lines_right)
 
             ' The date is not wrapped. It is right-aligned to the margin at the measured width, so
             ' its start matches the end of the customer box.
@@ -98,7 +98,7 @@ Partial Public Class Batt_form
             ' example, if the project wraps to 2 lines and the customer to 1, with
             ' print_font_det_h = 13, both boxes are 26 high. Math.Max(1, …) keeps an empty field
             ' from producing a zero-height box.
-            value_project.Height = Math.Max(1, Math.Max(traily, txtheig1)) * print_font_det_h
+            value_project.Height = Math.Max(1, Math.Max(lines_left, lines_right)) * print_font_det_h
             value_date.Height = value_project.Height
             e.Graphics.DrawRectangle(print_pen, value_project)
             e.Graphics.DrawRectangle(print_pen, value_date)
@@ -112,14 +112,14 @@ Partial Public Class Batt_form
             ' The top repeats the header-box height from above, so the comments box starts exactly
             ' at the bottom edge of the project and customer boxes. It spans the full margin
             ' width, unlike the two half-width header boxes.
-            Dim value_comments As Rectangle = New Rectangle(CInt(marginX), CInt(marginY + 2 + (Math.Max(Math.Max(traily, txtheig1), 1) * print_font_det_h)), e.MarginBounds.Right - e.MarginBounds.Left, 500)
+            Dim value_comments As Rectangle = New Rectangle(CInt(marginX), CInt(marginY + 2 + (Math.Max(Math.Max(lines_left, lines_right), 1) * print_font_det_h)), e.MarginBounds.Right - e.MarginBounds.Left, 500)
             e.Graphics.DrawString(lb_comments.Text & ": " & t_comments.Text, print_font_det, Brushes.Black, value_comments)
 
-            e.Graphics.MeasureString(lb_comments.Text & ": " & t_comments.Text, print_font_det, New SizeF(value_comments.Width, 500), New StringFormat(), trailx, traiy)
+            e.Graphics.MeasureString(lb_comments.Text & ": " & t_comments.Text, print_font_det, New SizeF(value_comments.Width, 500), New StringFormat(), chars_fitted, lines_comments)
 
             ' The height is the number of wrapped comment lines times the line height, never less
             ' than one line, so an empty comment still gets a one-line frame.
-            value_comments.Height = Math.Max(traiy, 1) * print_font_det_h
+            value_comments.Height = Math.Max(lines_comments, 1) * print_font_det_h
             e.Graphics.DrawRectangle(print_pen, value_comments)
 
             ' The input data begins one blank line below the comments box.
@@ -177,7 +177,7 @@ Partial Public Class Batt_form
                     ' current_header is still 0 on this first row, so the caption is measured over
                     ' the whole left column width. Later rows set it to the width of the value
                     ' just drawn.
-                    e.Graphics.MeasureString(rb_Max_Speed.Text & ":", print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(rb_Max_Speed.Text & ":", print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     ' A motor heading without brand and model is printed only when both fields are
                     ' empty. Otherwise brand, model and motor type are joined with commas into one
@@ -185,19 +185,19 @@ Partial Public Class Batt_form
                     If Me.internal_data.ext_motor.Motor_Brand = "" And Me.internal_data.ext_motor.Motor_model = "" Then
                         If Op_IM.Checked Then
                             e.Graphics.DrawString(Op_IM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                            e.Graphics.MeasureString(Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                            e.Graphics.MeasureString(Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                         Else
                             e.Graphics.DrawString(Op_PMSM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                            e.Graphics.MeasureString(Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                            e.Graphics.MeasureString(Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                         End If
 
                     Else
                         If Op_IM.Checked Then
                             e.Graphics.DrawString(Me.internal_data.ext_motor.Motor_Brand & ", " & Me.internal_data.ext_motor.Motor_model & ", " & Op_IM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                            e.Graphics.MeasureString(Me.internal_data.ext_motor.Motor_Brand & ", " & Me.internal_data.ext_motor.Motor_model & ", " & Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                            e.Graphics.MeasureString(Me.internal_data.ext_motor.Motor_Brand & ", " & Me.internal_data.ext_motor.Motor_model & ", " & Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                         Else
                             e.Graphics.DrawString(Me.internal_data.ext_motor.Motor_Brand & ", " & Me.internal_data.ext_motor.Motor_model & ", " & Op_PMSM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                            e.Graphics.MeasureString(Me.internal_data.ext_motor.Motor_Brand & ", " & Me.internal_data.ext_motor.Motor_model & ", " & Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                            e.Graphics.MeasureString(Me.internal_data.ext_motor.Motor_Brand & ", " & Me.internal_data.ext_motor.Motor_model & ", " & Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                         End If
                     End If
                 End If
@@ -205,7 +205,7 @@ Partial Public Class Batt_form
                 ' The row is as tall as the taller of its two sides. For example, a caption that
                 ' wraps to 2 lines next to a 1-line motor heading moves text_top down 2 ×
                 ' print_font_det_h.
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -221,22 +221,22 @@ Partial Public Class Batt_form
                         ' The label rectangle ends where the value begins, so a long label wraps
                         ' onto further lines instead of running under the number.
                         e.Graphics.DrawString(lb_Phase_Current.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_V_1k.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Ke.ToString("F2"), print_font_det).Width
                         current_header = textdat_length
                         e.Graphics.DrawString(Me.internal_data.Ke.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_Ke.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
 
                 End If
 
-                ' Only the right column was drawn on this row, so the step uses txtheig1 alone.
-                ' traily still holds the count from an earlier row.
-                text_top = text_top + (print_font_det_h * txtheig1)
+                ' Only the right column was drawn on this row, so the step uses lines_right alone.
+                ' lines_left still holds the count from an earlier row.
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -247,7 +247,7 @@ Partial Public Class Batt_form
                     current_header = textdat_length
                     e.Graphics.DrawString(Me.internal_data.DC_Voltage.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_DC_Bus.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_DC_Bus.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_DC_Bus.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
 
                     If Op_IM.Checked Then
@@ -255,35 +255,35 @@ Partial Public Class Batt_form
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Stator_Resistance.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Stator_Resistance.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_IM_Stat_res.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_IM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_Ohm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Stator_Resistance.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Stator_Resistance.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_PM_Stat_res.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
                 ' Both sides were measured on this row, so the step follows the taller one.
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Current.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
@@ -291,34 +291,34 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_Hz.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_perc_5.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Desired_Torque.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Desired_Torque.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Des_Torque.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Des_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Des_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_V_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_IM_Volt.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Volt.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_5.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Current_At_Torque.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Current_At_Torque.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Curr_Torque.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Curr_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Curr_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -326,34 +326,34 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Current.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     If Op_IM.Checked Then
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_poles.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
                 ' The extra line leaves one blank line between the last input row and the results
                 ' separator.
-                text_top = text_top + (print_font_det_h * (txtheig1 + 1))
+                text_top = text_top + (print_font_det_h * (lines_right + 1))
 
                 ' Results are added only when this result field has text. The printed numbers
                 ' themselves come from internal_data, not from the text box.
@@ -375,33 +375,33 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Max_Drive_Out_Voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Max_Drive_Out_Voltage.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_max_out_V.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_max_out_V.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_max_out_V.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     End If
 
-                    ' Result rows use only the left column, so traily alone decides the step.
-                    text_top = text_top + (print_font_det_h * traily)
+                    ' Result rows use only the left column, so lines_left alone decides the step.
+                    text_top = text_top + (print_font_det_h * lines_left)
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
                         e.Graphics.DrawString(lb_Hz_40.Text, print_font_det, Brushes.Black, right1, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Max_Output_Freq.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Max_Output_Freq.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_Max_out_Freq.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_Max_out_Freq.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_Max_out_Freq.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     End If
 
-                    text_top = text_top + (print_font_det_h * traily)
+                    text_top = text_top + (print_font_det_h * lines_left)
 
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                         e.Graphics.DrawString(lb_rpm_40.Text, print_font_det, Brushes.Black, right1, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Max_Output_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Max_Output_Speed.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_Max_out_speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_Max_out_speed.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_Max_out_speed.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
                     End If
 
-                    text_top = text_top + (print_font_det_h * traily)
+                    text_top = text_top + (print_font_det_h * lines_left)
 
                 End If
 
@@ -425,19 +425,19 @@ Partial Public Class Batt_form
                     ' DC-voltage option text.
                     e.Graphics.DrawString(rb_DC_voltage.Text, print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - left, 5000))
 
-                    e.Graphics.MeasureString(rb_DC_voltage.Text & ":", print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(rb_DC_voltage.Text & ":", print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(Op_IM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                        e.Graphics.MeasureString(Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(Op_PMSM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                        e.Graphics.MeasureString(Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -448,19 +448,19 @@ Partial Public Class Batt_form
                         current_header = textdat_length
                         e.Graphics.DrawString(Me.internal_data.Phase_Current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_Phase_Current.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_V_1k.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Ke.ToString("F2"), print_font_det).Width
                         current_header = textdat_length
                         e.Graphics.DrawString(Me.internal_data.Ke.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_Ke.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -469,75 +469,75 @@ Partial Public Class Batt_form
                     current_header = textdat_length
                     e.Graphics.DrawString(Me.internal_data.Max_Speed.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_Des_Speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_Des_Speed.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_Des_Speed.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_Ohm.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Stator_Resistance.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Stator_Resistance.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_IM_Stat_res.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_IM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_Ohm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Stator_Resistance.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Stator_Resistance.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_PM_Stat_res.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Current.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_Hz.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_perc_5.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Desired_Torque.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Desired_Torque.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Des_Torque.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Des_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Des_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_V_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_IM_Volt.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Volt.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_5.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Current_At_Torque.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Current_At_Torque.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Curr_Torque.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Curr_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Curr_Torque.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -545,32 +545,32 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_Current.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     If Op_IM.Checked Then
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_PM_poles.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * (txtheig1 + 1))
+                text_top = text_top + (print_font_det_h * (lines_right + 1))
 
 
                 ' The shorter result block of this layout appears only when the minimum DC voltage
@@ -590,22 +590,22 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Min_DC_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Min_DC_voltage.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_min_DC.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_min_DC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_min_DC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     End If
 
-                    text_top = text_top + (print_font_det_h * traily)
+                    text_top = text_top + (print_font_det_h * lines_left)
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
                         e.Graphics.DrawString(lb_VAC.Text, print_font_det, Brushes.Black, right1, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Min_AC_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Min_AC_voltage.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_min_AC.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_min_AC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_min_AC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     End If
 
-                    text_top = text_top + (print_font_det_h * traily)
+                    text_top = text_top + (print_font_det_h * lines_left)
 
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -613,7 +613,7 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Max_Output_Freq.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Max_Output_Freq.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_Max_out_Freq.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_Max_out_Freq.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_Max_out_Freq.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     End If
                 End If
@@ -636,19 +636,19 @@ Partial Public Class Batt_form
 
                     e.Graphics.DrawString(rb_DC_voltage.Text, print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - left, 5000))
 
-                    e.Graphics.MeasureString(rb_DC_voltage.Text & ":", print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(rb_DC_voltage.Text & ":", print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(Op_IM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                        e.Graphics.MeasureString(Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(Op_IM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(Op_PMSM.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - right2, 5000))
-                        e.Graphics.MeasureString(Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(Op_PMSM.Text & ":", print_font_det, New SizeF(right3 - current_header - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -656,17 +656,17 @@ Partial Public Class Batt_form
                     ' capacity goes on the same row in the right column.
                     e.Graphics.DrawString(ch_sizing.Text, print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - left, 5000))
 
-                    e.Graphics.MeasureString(ch_sizing.Text, print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(ch_sizing.Text, print_font_det, New SizeF(right1 - current_header - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     e.Graphics.DrawString(lb_kW.Text, print_font_det, Brushes.Black, right3, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Motor_capacity.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Motor_capacity.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_Motor_Cap.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                    e.Graphics.MeasureString(lb_Motor_Cap.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_Motor_Cap.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -676,16 +676,16 @@ Partial Public Class Batt_form
                     e.Graphics.DrawString(Me.internal_data.Max_Speed.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_Des_Speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
 
-                    e.Graphics.MeasureString(lb_Des_Speed.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_Des_Speed.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     e.Graphics.DrawString(lb_rpm.Text, print_font_det, Brushes.Black, right3, text_top)
                     Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Motor_Speed.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Motor_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                     e.Graphics.DrawString(lb_Motor_speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                    e.Graphics.MeasureString(lb_Motor_speed.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_Motor_speed.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 ' The external-consumers heading shares this row with the motor voltage in the
                 ' right column.
@@ -697,11 +697,11 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Motor_voltage.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Motor_voltage.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_Motor_Voltage.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                    e.Graphics.MeasureString(lb_Motor_Voltage.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_Motor_Voltage.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 ' From here to the inverter heading, the left column lists the external consumers
                 ' in W and the right column lists motor data. Each row pairs one of each.
@@ -710,48 +710,48 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Light_cons.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Light_cons.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_light.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_light.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_light.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     e.Graphics.DrawString(lb_A.Text, print_font_det, Brushes.Black, right3, text_top)
                     Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Motor_current.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Motor_current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                     e.Graphics.DrawString(lb_Motor_current.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                    e.Graphics.MeasureString(lb_Motor_current.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_Motor_current.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_W_2.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Controller_cons.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Controller_cons.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_controller.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_controller.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_controller.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     e.Graphics.DrawString(lb_kgm2.Text, print_font_det, Brushes.Black, right3, text_top)
                     Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Motor_inertia.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Motor_inertia.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                     e.Graphics.DrawString(lb_Motor_inertia.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                    e.Graphics.MeasureString(lb_Motor_inertia.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_Motor_inertia.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_W_3.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Doors_cons.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Doors_cons.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_door_drives.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_door_drives.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_door_drives.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Motor_eff.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Motor_eff.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                     e.Graphics.DrawString(lb_Motor_Eff.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                    e.Graphics.MeasureString(lb_Motor_Eff.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_Motor_Eff.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -759,7 +759,7 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Brake_cons.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Brake_cons.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_brake.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_brake.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_brake.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     ' The cos phi row appears only for induction motors. For PMSM the right side
                     ' of this row stays empty.
@@ -767,67 +767,67 @@ Partial Public Class Batt_form
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Motor_cos_phi.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Motor_cos_phi.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_Motor_Cos_phi.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_Motor_Cos_phi.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Motor_Cos_phi.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
 
 
-                ' For PMSM nothing was measured on the right side of the row above, so txtheig1
+                ' For PMSM nothing was measured on the right side of the row above, so lines_right
                 ' here still holds the count from an earlier row.
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_W_5.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Active_cons.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Active_cons.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_Active_ext.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_Active_ext.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_Active_ext.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_Ohm.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Stator_Resistance.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Stator_Resistance.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_IM_Stat_res.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_IM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_Ohm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Stator_Resistance.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Stator_Resistance.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_PM_Stat_res.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Stat_res.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_s.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Working_time.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Working_time.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_working_time.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_working_time.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_working_time.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If Op_IM.Checked Then
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.IM_poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_IM_poles.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_PM_poles.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
                     ' The inverter heading shares its row with the induction-motor frequency. For
-                    ' PMSM only the heading is drawn, and the next step reuses the txtheig1 left
+                    ' PMSM only the heading is drawn, and the next step reuses the lines_right left
                     ' from the row before.
                     e.Graphics.DrawString(Inv_group.Text, print_font_det_under, Brushes.Black, left, text_top)
 
@@ -836,12 +836,12 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_IM_Freq.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     ' On this row both the value and the label come from internal_data (Inv_used
@@ -850,25 +850,25 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Inv_used, print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Inv_used, print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(Me.internal_data.Inv_series & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(Me.internal_data.Inv_series & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(Me.internal_data.Inv_series & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_A_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Magnetizing.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Magnetizing.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_IM_Mag.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_IM_Mag.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Mag.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_V_5.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Back_EMF.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.PM_Back_EMF.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_PM_Back_EMF.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_PM_Back_EMF.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_PM_Back_EMF.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -876,25 +876,25 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Stby_Losses.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Stby_Losses.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_stby_losses.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_stby_losses.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_stby_losses.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If Op_IM.Checked Then
                         e.Graphics.DrawString(lb_A_3.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Current_At_100.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Current_At_100.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_IM_Curr_100.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_IM_Curr_100.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_IM_Curr_100.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_V_1k.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Ke.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Ke.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_Ke.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Ke.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -902,7 +902,7 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Full_Losses.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Full_Losses.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_full_losses.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_full_losses.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_full_losses.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     ' The miscellaneous heading is drawn in the right column on the same row as
                     ' the full losses value.
@@ -910,25 +910,25 @@ Partial Public Class Batt_form
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_A_20.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Full_current.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Full_current.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_Full_current.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_Full_current.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_Full_current.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     e.Graphics.DrawString(lb_acc_30.Text, print_font_det, Brushes.Black, right3, text_top)
                     Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Lift_Acc.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Lift_Acc.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                     e.Graphics.DrawString(lb_lift_acc.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                    e.Graphics.MeasureString(lb_lift_acc.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_lift_acc.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                 End If
 
-                ' Floor level is a right-column-only row, so the step after it uses txtheig1
+                ' Floor level is a right-column-only row, so the step after it uses lines_right
                 ' alone.
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 'Floor level
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
@@ -936,11 +936,11 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Floor_Level.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Floor_Level.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_floor_dist.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                    e.Graphics.MeasureString(lb_floor_dist.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_floor_dist.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                 End If
 
-                text_top = text_top + (print_font_det_h * txtheig1)
+                text_top = text_top + (print_font_det_h * lines_right)
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -956,7 +956,7 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Car_capacity.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Car_capacity.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_load_mass.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_load_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_load_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     ' For a gearless machine, the checkbox text replaces the gear inertia on this
                     ' row, and the gear efficiency and gear ratio rows below leave their right
@@ -971,20 +971,20 @@ Partial Public Class Batt_form
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Gear_inertia.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Gear_inertia.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_Gear_Inertia.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_Gear_Inertia.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Gear_Inertia.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_kg_91.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Car_weight.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Car_weight.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_car_mass.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_car_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_car_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     ' Gear efficiency is printed only for geared machines. The left-column car
                     ' mass is printed either way.
@@ -992,68 +992,68 @@ Partial Public Class Batt_form
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Gear_eff.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Gear_eff.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_gear_eff.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_gear_eff.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_gear_eff.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_kg_92.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Rope_Weight.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Rope_Weight.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_rope_mass.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_rope_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_rope_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If check_gearless.Checked = False Then
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Gear_motor.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Gear_motor.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_Gear_motor.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_Gear_motor.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_Gear_motor.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_kg_93.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Counter_Weight.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Counter_Weight.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_counter_mass.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_counter_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_counter_mass.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     If check_gearless.Checked = False Then
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Gear_car.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Gear_car.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_gear_car.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_gear_car.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_gear_car.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                     End If
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                     e.Graphics.DrawString(lb_perc_90.Text, print_font_det, Brushes.Black, right1, text_top)
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Ropes_comp.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Ropes_comp.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_ropes_comp.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_ropes_comp.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_ropes_comp.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     e.Graphics.DrawString(lb_mm2.Text, print_font_det, Brushes.Black, right3, text_top)
                     Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Sheave_diam.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Sheave_diam.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                     e.Graphics.DrawString(lb_sheave_diam.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                    e.Graphics.MeasureString(lb_sheave_diam.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_sheave_diam.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -1063,18 +1063,18 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Shaft_eff.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Shaft_eff.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_Shaft_eff.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_Shaft_eff.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_Shaft_eff.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                     e.Graphics.DrawString(lb_kgm23.Text, print_font_det, Brushes.Black, right3, text_top)
                     Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Sheave_inertia.ToString("F2"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.Sheave_inertia.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                     e.Graphics.DrawString(lb_sheave_inertia.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                    e.Graphics.MeasureString(lb_sheave_inertia.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                    e.Graphics.MeasureString(lb_sheave_inertia.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
 
                 End If
 
-                text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                 If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -1083,12 +1083,12 @@ Partial Public Class Batt_form
                     Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.roping.ToString("F0"), print_font_det).Width
                     e.Graphics.DrawString(Me.internal_data.roping.ToString("F0"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                     e.Graphics.DrawString(lb_roping.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                    e.Graphics.MeasureString(lb_roping.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                    e.Graphics.MeasureString(lb_roping.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                 End If
 
-                ' Roping is a left-column-only row, so traily alone decides the step.
-                text_top = text_top + (print_font_det_h * traily)
+                ' Roping is a left-column-only row, so lines_left alone decides the step.
+                text_top = text_top + (print_font_det_h * lines_left)
 
 
                 ' The full result block, with rescue time, currents, energy and battery
@@ -1110,32 +1110,32 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Min_DC_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Min_DC_voltage.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_min_DC.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_min_DC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_min_DC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                         e.Graphics.DrawString(lb_s_40.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Rescue_Time.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Rescue_Time.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_rescue_time.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_rescue_time.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_rescue_time.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
-                    text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                    text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
                         e.Graphics.DrawString(lb_VAC.Text, print_font_det, Brushes.Black, right1, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Min_AC_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Min_AC_voltage.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_min_AC.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_min_AC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_min_AC.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                         e.Graphics.DrawString(lb_A_40.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Average_RMS_Current.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Average_RMS_Current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_RMS_curr.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_RMS_curr.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_RMS_curr.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
-                    text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                    text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -1143,49 +1143,49 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Max_Output_Freq.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Max_Output_Freq.ToString("F2"), print_font_det, Brushes.Black, right1 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_Max_out_Freq.Text & ":", print_font_det, Brushes.Black, New Rectangle(left, text_top, right1 - textdat_length - left, 5000))
-                        e.Graphics.MeasureString(lb_Max_out_Freq.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), trailx, traily)
+                        e.Graphics.MeasureString(lb_Max_out_Freq.Text & ":", print_font_det, New SizeF(right1 - textdat_length - left, 500), New StringFormat(), chars_fitted, lines_left)
 
                         e.Graphics.DrawString(lb_A_41.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Peak_Current.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Peak_Current.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_peak_curr.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_peak_curr.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_peak_curr.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                     End If
 
-                    text_top = text_top + (print_font_det_h * Math.Max(traily, txtheig1))
+                    text_top = text_top + (print_font_det_h * Math.Max(lines_left, lines_right))
 
                     ' From here on, the result rows use only the right column, so each step uses
-                    ' txtheig1 alone.
+                    ' lines_right alone.
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                         e.Graphics.DrawString(lb_Ah_40.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Capacity_Needed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Capacity_Needed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_needed_cap.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_needed_cap.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_needed_cap.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
-                    text_top = text_top + (print_font_det_h * txtheig1)
+                    text_top = text_top + (print_font_det_h * lines_right)
 
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                         e.Graphics.DrawString(lb_kJ_40.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Mech_Energy.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Mech_Energy.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_mech_energy.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_mech_energy.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_mech_energy.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
-                    text_top = text_top + (print_font_det_h * txtheig1)
+                    text_top = text_top + (print_font_det_h * lines_right)
 
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
                         e.Graphics.DrawString(lb_Ah_41.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Batt_Capacity.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Batt_Capacity.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_batt_cap.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_batt_cap.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_batt_cap.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
-                    text_top = text_top + (print_font_det_h * txtheig1)
+                    text_top = text_top + (print_font_det_h * lines_right)
 
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
@@ -1194,22 +1194,22 @@ Partial Public Class Batt_form
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Num_Branches.ToString("F0"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Num_Branches.ToString("F0"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_num_branch.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_num_branch.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_num_branch.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                     End If
 
-                    text_top = text_top + (print_font_det_h * txtheig1)
+                    text_top = text_top + (print_font_det_h * lines_right)
 
                     If text_top < e.PageBounds.Bottom And text_top < message_advise_1.Top Then
 
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.Modules_Branch.ToString("F0"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Modules_Branch.ToString("F0"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
                         e.Graphics.DrawString(lb_mod_branch.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
-                        e.Graphics.MeasureString(lb_mod_branch.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_mod_branch.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
 
                     End If
 
-                    text_top = text_top + (print_font_det_h * txtheig1)
+                    text_top = text_top + (print_font_det_h * lines_right)
 
                     ' The peak battery current is the last row. Nothing is placed after it, so
                     ' text_top is not advanced again.
@@ -1218,7 +1218,7 @@ Partial Public Class Batt_form
                         Dim textdat_length_right As Integer = e.Graphics.MeasureString(Me.internal_data.Max_Peak_Current_Batt.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.Max_Peak_Current_Batt.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length_right, text_top)
                         e.Graphics.DrawString(lb_peak_batt.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length_right - right2, 5000))
-                        e.Graphics.MeasureString(lb_peak_batt.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), trailx, txtheig1)
+                        e.Graphics.MeasureString(lb_peak_batt.Text & ":", print_font_det, New SizeF(right3 - textdat_length_right - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     End If
 
                 End If
