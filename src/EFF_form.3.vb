@@ -253,11 +253,11 @@ Partial Public Class EFF_form
 
             If dialog Or (Not dialog And path = "") Then
                 Dim myfilestream As FileStream
-                Dim certstore As CryptoStream
+                Dim cryptostream As CryptoStream
                 Dim save_dialog As New SaveFileDialog
-                Dim certalg As ICryptoTransform
+                Dim des_transform As ICryptoTransform
                 Dim st As String
-                Dim returned_data As Integer
+                Dim index As Integer
 
                 ' Preapare the Dialog:
                 If My.Settings.Folder_path = "" Then
@@ -275,18 +275,18 @@ Partial Public Class EFF_form
 
                     Dim mySerializer As New XmlSerializer(GetType(energy_data))
                     myfilestream = New FileStream(st, FileMode.Create, FileAccess.Write)
-                    Dim mydescrip As New System.Security.Cryptography.DESCryptoServiceProvider
-                    certalg = mydescrip.CreateEncryptor(byteKey, byteIV)
-                    certstore = New CryptoStream(myfilestream, certalg, CryptoStreamMode.Write)
-                    mySerializer.Serialize(certstore, Me.internal_data)
+                    Dim myDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider
+                    des_transform = myDESprovider.CreateEncryptor(byteKey, byteIV)
+                    cryptostream = New CryptoStream(myfilestream, des_transform, CryptoStreamMode.Write)
+                    mySerializer.Serialize(cryptostream, Me.internal_data)
                     myfilestream.Flush()
-                    certstore.FlushFinalBlock()
+                    cryptostream.FlushFinalBlock()
                     myfilestream.Close()
 
                     ' Change the path:
-                    returned_data = InStr(Me.Text, "-")
-                    If returned_data <> 0 Then
-                        Me.Text = Strings.Left(Me.Text, returned_data) & " " & save_dialog.FileName
+                    index = InStr(Me.Text, "-")
+                    If index <> 0 Then
+                        Me.Text = Strings.Left(Me.Text, index) & " " & save_dialog.FileName
                     Else
                         Me.Text = Me.Text & " - " & save_dialog.FileName
                     End If
@@ -305,19 +305,19 @@ Partial Public Class EFF_form
 
                 Dim mypath As String = path
                 Dim myfilestream As FileStream
-                Dim certstore As CryptoStream
-                Dim certalg As ICryptoTransform
+                Dim cryptostream As CryptoStream
+                Dim des_transform As ICryptoTransform
                 store_data(Me.internal_data)
                 Dim mySerializer As New XmlSerializer(GetType(energy_data))
                 myfilestream = New FileStream(mypath, FileMode.Create, FileAccess.Write)
 
-                Dim mydescrip As New System.Security.Cryptography.DESCryptoServiceProvider
-                certalg = mydescrip.CreateEncryptor(byteKey, byteIV)
-                certstore = New CryptoStream(myfilestream, certalg, CryptoStreamMode.Write)
+                Dim myDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider
+                des_transform = myDESprovider.CreateEncryptor(byteKey, byteIV)
+                cryptostream = New CryptoStream(myfilestream, des_transform, CryptoStreamMode.Write)
 
-                mySerializer.Serialize(certstore, Me.internal_data)
+                mySerializer.Serialize(cryptostream, Me.internal_data)
                 myfilestream.Flush()
-                certstore.FlushFinalBlock()
+                cryptostream.FlushFinalBlock()
                 myfilestream.Close()
 
                 saved = True
@@ -335,10 +335,10 @@ Partial Public Class EFF_form
             Dim deserializeData As energy_data
             Dim mySerializer As XmlSerializer
             Dim myfilestream As FileStream
-            Dim certstore As CryptoStream
-            Dim certalg As ICryptoTransform
+            Dim cryptostream As CryptoStream
+            Dim des_transform As ICryptoTransform
 
-            Dim returned_data As Integer
+            Dim index As Integer
 
             mySerializer = New XmlSerializer(GetType(energy_data))
             myfilestream = New FileStream(load_path, FileMode.Open, FileAccess.Read)
@@ -346,16 +346,16 @@ Partial Public Class EFF_form
                 ' The following line provides a DESCryptoServiceProvider for the program
                 Dim myDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider
 
-                certalg = myDESprovider.CreateDecryptor(byteKey, byteIV)
-                certstore = New CryptoStream(myfilestream, certalg, CryptoStreamMode.Read)
-                deserializeData = CType(mySerializer.Deserialize(certstore), energy_data)
+                des_transform = myDESprovider.CreateDecryptor(byteKey, byteIV)
+                cryptostream = New CryptoStream(myfilestream, des_transform, CryptoStreamMode.Read)
+                deserializeData = CType(mySerializer.Deserialize(cryptostream), energy_data)
                 myfilestream.Close()
             End Using
 
             ' Change the path:
-            returned_data = InStr(Me.Text, "-")
-            If returned_data <> 0 Then
-                Me.Text = Strings.Left(Me.Text, returned_data) & " " & load_path
+            index = InStr(Me.Text, "-")
+            If index <> 0 Then
+                Me.Text = Strings.Left(Me.Text, index) & " " & load_path
             Else
                 Me.Text = Me.Text & " - " & load_path
             End If
