@@ -316,11 +316,11 @@ Partial Class Batt_form
             Dim sel_form As New data_sel_form(3)
             If sel_form.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 internal_data.ext_sheave.name = sel_form.sheave_name
-                Dim age As New sheave_fam.sheave_data
-                age.diam = sel_form.chosen_sheave.diam
-                age.inertia = sel_form.chosen_sheave.inertia
-                t_Sheave_diam.Text = age.diam.ToString("f2")
-                t_Sheave_inertia.Text = age.inertia.ToString("F2")
+                Dim sheave As New sheave_fam.sheave_data
+                sheave.diam = sel_form.chosen_sheave.diam
+                sheave.inertia = sel_form.chosen_sheave.inertia
+                t_Sheave_diam.Text = sheave.diam.ToString("f2")
+                t_Sheave_inertia.Text = sheave.inertia.ToString("F2")
                 Delete_Results()
             End If
             sel_form.Dispose()

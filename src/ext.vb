@@ -56,7 +56,7 @@ Public Class rope_fam
     Public Sub add_diam(ByVal diameter As Decimal, ByVal weight As Decimal)
         Try
             'see if the diameter exists and update
-            Dim [try] As Boolean = False
+            Dim found As Boolean = False
             ' On an empty list this loop does nothing, and the diameter is added below.
             For i As Integer = 0 To d_lst.Count - 1
                 Dim item As diam_data = d_lst(i)
@@ -68,17 +68,17 @@ Public Class rope_fam
                     ' write-back the new weight would be lost. The loop does not stop at a hit, so
                     ' duplicate diameters all get the weight.
                     d_lst(i) = item
-                    [try] = True
+                    found = True
                 End If
             Next
             'if it doesn't not exist add
-            If Not [try] Then
+            If Not found Then
                 ' Both fields of a new structure start at zero and are then set.
-                Dim age As diam_data
-                age.diam = diameter
-                age.weight = weight
+                Dim new_diam As diam_data
+                new_diam.diam = diameter
+                new_diam.weight = weight
                 'add
-                d_lst.Add(age)
+                d_lst.Add(new_diam)
             End If
         Catch ex As Exception
             MessageBox.Show("Error 700: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -89,13 +89,13 @@ Public Class rope_fam
     ''' duplicates the last match wins.
     ''' </summary>
     Public Function weight(ByVal diameter As Decimal) As Decimal
-        Dim thing As Decimal = -1
+        Dim found_weight As Decimal = -1
         For Each item As diam_data In d_lst
             If item.diam = diameter Then
-                thing = item.weight
+                found_weight = item.weight
             End If
         Next
-        Return thing
+        Return found_weight
     End Function
     Public Sub Clear_data()
         d_lst.Clear()
