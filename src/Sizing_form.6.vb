@@ -8,12 +8,8 @@ Partial Public Class Sizing_form
     ''' <summary>
     ''' Returns the lift speed text exactly as typed, with no decimal conversion or parsing.
     ''' </summary>
-    Public Function time_data() As String
-        Dim time_here As String
-
-        time_here = t_Lift_Speed.Text
-
-        Return time_here
+    Public Function speed_data() As String
+        Return t_Lift_Speed.Text
 
     End Function
     ''' <summary>

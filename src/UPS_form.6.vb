@@ -183,13 +183,8 @@ Partial Public Class UPS_form
     ''' <summary>
     ''' Returns only the nominal speed text. There is no Try here, so errors reach the caller.
     ''' </summary>
-    Public Function time_data() As String
-
-        Dim data As String = ""
-
-        data = t_speed.Text
-
-        Return data
+    Public Function speed_data() As String
+        Return t_speed.Text
     End Function
 
 #End Region
