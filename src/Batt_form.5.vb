@@ -1,5 +1,4 @@
 Imports System.IO
-Imports extra_functions
 Imports System.Xml
 Imports System.Xml.Serialization
 Imports System.Security.Cryptography

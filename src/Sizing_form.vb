@@ -1,8 +1,6 @@
 Option Strict On
 Option Explicit On
 Imports System.IO
-Imports WindowsApplication1.Form_sheave.sheave_data
-Imports WindowsApplication1.Form_ropes.rope_totals
 Imports Microsoft.VisualBasic.PowerPacks
 Imports System.Security.Cryptography
 

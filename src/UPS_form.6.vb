@@ -486,7 +486,6 @@ Partial Public Class UPS_form
         Try
             Dim form_sel As New data_sel_form(1)
             Dim dec_p As Decimal
-            Dim dec_c As Decimal
             Dim eff_new As Decimal
 
 
