@@ -320,7 +320,6 @@ Partial Public Class Batt_form
                     serializer.Serialize(cryptostream, internal_data)
                     fs.Flush()
                     cryptostream.FlushFinalBlock()
-                    fs.Close()
                     End Using
                     End Using
                     End Using
@@ -359,7 +358,6 @@ Partial Public Class Batt_form
                 serializer.Serialize(cryptostream, internal_data)
                 fs.Flush()
                 cryptostream.FlushFinalBlock()
-                fs.Close()
                 End Using
                 End Using
                 End Using
@@ -392,7 +390,6 @@ Partial Public Class Batt_form
             Dim reader As XmlReader = XmlReader.Create(cryptostream, reader_settings)
             internal_data = CType(deserializer.Deserialize(reader), Batt_data)
             End Using
-            fs.Close()
             End Using
             End Using
 

@@ -334,22 +334,19 @@ Partial Public Class EFF_form
         Try
             Dim deserializeData As energy_data
             Dim mySerializer As XmlSerializer
-            Dim myfilestream As FileStream
             Dim cryptostream As CryptoStream
             Dim des_transform As ICryptoTransform
 
             Dim index As Integer
 
             mySerializer = New XmlSerializer(GetType(energy_data))
-            myfilestream = New FileStream(load_path, FileMode.Open, FileAccess.Read)
-            Using myfilestream
+            Using myfilestream As New FileStream(load_path, FileMode.Open, FileAccess.Read)
                 ' The following line provides a DESCryptoServiceProvider for the program
                 Dim myDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider
 
                 des_transform = myDESprovider.CreateDecryptor(byteKey, byteIV)
                 cryptostream = New CryptoStream(myfilestream, des_transform, CryptoStreamMode.Read)
                 deserializeData = CType(mySerializer.Deserialize(cryptostream), energy_data)
-                myfilestream.Close()
             End Using
 
             ' Change the path:

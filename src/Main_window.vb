@@ -162,7 +162,6 @@ Public Class Main_window
               desdencrypt, CryptoStreamMode.Read)
 
             int_data = serializer.Deserialize(cryptostream)
-            Filestr.Close()
 
         Catch ex As Exception
             MessageBox.Show("Error 101: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -180,7 +179,6 @@ Public Class Main_window
         Try
             Filestr = New System.IO.FileStream(Application.StartupPath & "\ext_db.xml", IO.FileMode.Open)
             ext_db = serializer.Deserialize(Filestr)
-            Filestr.Close()
 
         Catch ex As Exception
             MessageBox.Show("Error 102: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -223,7 +223,6 @@ Partial Public Class Sizing_form
                 }).CreateDecryptor
                 Dim cs As New CryptoStream(TextFileStream, des, CryptoStreamMode.Read)
                 internal_data = CType(x.Deserialize(cs), Sizing_Data)
-                TextFileStream.Close()
             End Using
 
             Dim i As Integer

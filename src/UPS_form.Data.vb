@@ -246,7 +246,6 @@ Partial Public Class UPS_form
                 Dim myDecryptor As ICryptoTransform = myDESCryptoProviderDecypt.CreateDecryptor()
                 Dim myCryptoStreamDecrypt = New CryptoStream(myFileStream, myDecryptor, CryptoStreamMode.Read)
                 internal_data = CType(mySerializer.Deserialize(myCryptoStreamDecrypt), ups_data)
-                myFileStream.Close()
             End Using
             Dim point1 As Integer
             point1 = InStr(Me.Text, "-")
