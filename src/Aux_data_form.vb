@@ -196,7 +196,7 @@ Public Class Aux_data_form
             If MessageBox.Show(Me, "Are you sure you want to delete the selected rope data?", MsgBoxStyle.Question, MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.OK Then
 
                 Dim delcount As Integer = 0
-                Dim found As Integer = 0
+                Dim found As Integer = -1
                 ' The last matching name wins. bt_add_Click keeps names from being added twice.
                 For Each rp As rope_fam In internal_data.rope_lst
                     If rp.name = cb_group_sel.Text Then
@@ -205,7 +205,8 @@ Public Class Aux_data_form
                     delcount = delcount + 1
                 Next
 
-                ' With an empty rope list the indexer throws and Error 605 is shown.
+                ' When no family has the selected name, found stays -1, so the indexer throws and
+                ' Error 605 is shown instead of a family being deleted.
                 internal_data.rope_lst.Remove(internal_data.rope_lst(found))
                 Populates_ropes()
             End If
@@ -354,7 +355,7 @@ Public Class Aux_data_form
 
             If MessageBox.Show(Me, "Are you sure you want to delete the selected sheave data?", MsgBoxStyle.Question, MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.OK Then
                 Dim delcount As Integer = 0
-                Dim found As Integer = 0
+                Dim found As Integer = -1
 
                 For Each rope As sheave_fam In internal_data.sheave_lst
                     If rope.name = cb_sh_group_sel.Text Then
@@ -487,10 +488,9 @@ Public Class Aux_data_form
 
             ' The data file sits beside the executable as ext_db.xml.
             Dim filepath As String = Application.StartupPath & "\" & "ext_db" & ".xml"
-            'clears the battery and motor lists
-            internal_data.batt_lst.Clear()
+            'clears the motor list
             ' Motors are held only in the grid until this point. Ropes and sheaves were already
-            ' written into internal_data as they were edited.
+            ' written into internal_data as they were edited, and batteries are kept as loaded.
             internal_data.motor_lst.Clear()
             'collecting all the motors and passing the data back to the main form
             For Each cell As DataGridViewRow In DG_motors.Rows

@@ -211,12 +211,21 @@ Public Class MainWindowTests
                              aux.cb_group_sel.SelectedItem = "Test ropes"
                              Edit(aux.dg_ropes, 0, "9")
                              Edit(aux.dg_ropes, 1, "0.3")
+                             ' A name that no family has deletes none.
+                             Dim families As Integer = aux.cb_group_sel.Items.Count
+                             aux.cb_group_sel.Text = "No such ropes"
+                             Assert.StartsWith("Error 605", Ui.Answering(Sub() Ui.Press(aux.bt_delete), reply:=DialogResult.OK).Last())
+                             Assert.Equal(families, aux.cb_group_sel.Items.Count)
                              aux.cb_group_sel.SelectedItem = "Compact"
                              Ui.Answering(Sub() Ui.Press(aux.bt_delete), reply:=DialogResult.OK)
 
                              aux.TabControl1.SelectedTab = aux.Sheave_tab
                              aux.t_sh_add.Text = "Test sheaves"
                              Ui.Press(aux.bt_sh_add)
+                             families = aux.cb_sh_group_sel.Items.Count
+                             aux.cb_sh_group_sel.Text = ""
+                             Assert.StartsWith("Error 612", Ui.Answering(Sub() Ui.Press(aux.bt_sh_delete), reply:=DialogResult.OK).Last())
+                             Assert.Equal(families, aux.cb_sh_group_sel.Items.Count)
                              aux.cb_sh_group_sel.SelectedItem = "Gearless"
                              Edit(aux.dg_sheaves, 1, "0.25")
                              ' The new-motor boxes stay as Add left them, empty.
@@ -236,6 +245,8 @@ Public Class MainWindowTests
             Dim gearless As sheave_fam = db.sheave_lst.Find(Function(s) s.name = "Gearless")
             Assert.Equal({240D, 320D, 400D}, gearless.d_lst.Select(Function(d) d.diam))
             Assert.Equal(0.25D, gearless.inertia(240))
+            ' The batteries, which the dialog does not show, are written back as they were read.
+            Assert.NotEmpty(db.batt_lst)
         Finally
             File.WriteAllText(file_path, shipped)
             main.ext_db = CType(New Xml.Serialization.XmlSerializer(GetType(aux_data)).Deserialize(New StringReader(shipped)), aux_data)
