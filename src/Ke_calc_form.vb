@@ -49,13 +49,17 @@ Public Class Ke_calc_form
 
     Private Sub bt_accept_Click(sender As System.Object, e As System.EventArgs) Handles bt_accept.Click
         ' A zero speed closes the dialog as Cancel even when Accept is pressed.
-        If Not (Get_decimal(t_Motor_speed.Text) = 0) Then
-            Me.DialogResult = Windows.Forms.DialogResult.OK
-            Me.Close()
-        Else
-            Me.DialogResult = Windows.Forms.DialogResult.Cancel
-            Me.Close()
-        End If
+        Try
+            If Not (Get_decimal(t_Motor_speed.Text) = 0) Then
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Me.Close()
+            Else
+                Me.DialogResult = Windows.Forms.DialogResult.Cancel
+                Me.Close()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Error 906: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
     End Sub
 

@@ -128,6 +128,10 @@ Public Class BattTests
                      Sub(f)
                          Dim ke As Ke_calc_form = CType(f, Ke_calc_form)
                          ke.t_PM_Back_EMF.Text = "300"
+                         ' A speed of a lone decimal point is refused with a message, and the dialog stays open.
+                         Ui.Answering(Sub() ke.t_Motor_speed.Text = ".")
+                         Assert.StartsWith("Error 906", Ui.Answering(Sub() ke.bt_accept.PerformClick()).Single())
+                         Assert.True(ke.Visible)
                          ke.t_Motor_speed.Text = "150"
                          ke.bt_accept.PerformClick()
                      End Sub)
