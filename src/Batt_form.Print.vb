@@ -273,7 +273,8 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
+                        e.Graphics.DrawString(lb_IM_Speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
+                        e.Graphics.MeasureString(lb_IM_Speed.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
@@ -291,6 +292,7 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_Hz.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
+                        e.Graphics.DrawString(lb_IM_Freq.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
                         e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_perc_5.Text, print_font_det, Brushes.Black, right3, text_top)
@@ -308,6 +310,7 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_V_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
+                        e.Graphics.DrawString(lb_IM_Volt.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
                         e.Graphics.MeasureString(lb_IM_Volt.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_5.Text, print_font_det, Brushes.Black, right3, text_top)
@@ -326,7 +329,8 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
+                        e.Graphics.DrawString(lb_IM_Speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
+                        e.Graphics.MeasureString(lb_IM_Speed.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
@@ -342,6 +346,7 @@ Partial Public Class Batt_form
                     If Op_IM.Checked Then
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
+                        e.Graphics.DrawString(lb_IM_poles.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
                         e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det).Width
@@ -493,7 +498,8 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
+                        e.Graphics.DrawString(lb_IM_Speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
+                        e.Graphics.MeasureString(lb_IM_Speed.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
@@ -510,6 +516,7 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_Hz.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Frequency.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
+                        e.Graphics.DrawString(lb_IM_Freq.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
                         e.Graphics.MeasureString(lb_IM_Freq.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_perc_5.Text, print_font_det, Brushes.Black, right3, text_top)
@@ -527,6 +534,7 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_V_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_voltage.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
+                        e.Graphics.DrawString(lb_IM_Volt.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
                         e.Graphics.MeasureString(lb_IM_Volt.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_5.Text, print_font_det, Brushes.Black, right3, text_top)
@@ -545,7 +553,8 @@ Partial Public Class Batt_form
                         e.Graphics.DrawString(lb_rpm_2.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_Speed.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
-                        e.Graphics.MeasureString(lb_Phase_Current.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
+                        e.Graphics.DrawString(lb_IM_Speed.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
+                        e.Graphics.MeasureString(lb_IM_Speed.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         e.Graphics.DrawString(lb_A_4.Text, print_font_det, Brushes.Black, right3, text_top)
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_current.ToString("F2"), print_font_det).Width
@@ -561,6 +570,7 @@ Partial Public Class Batt_form
                     If Op_IM.Checked Then
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.IM_poles.ToString("F2"), print_font_det).Width
                         e.Graphics.DrawString(Me.internal_data.IM_poles.ToString("F2"), print_font_det, Brushes.Black, right3 - textdat_length, text_top)
+                        e.Graphics.DrawString(lb_IM_poles.Text & ":", print_font_det, Brushes.Black, New Rectangle(right2, text_top, right3 - textdat_length - right2, 5000))
                         e.Graphics.MeasureString(lb_IM_poles.Text & ":", print_font_det, New SizeF(right3 - textdat_length - right2, 500), New StringFormat(), chars_fitted, lines_right)
                     Else
                         Dim textdat_length As Integer = e.Graphics.MeasureString(Me.internal_data.PM_Motor_Poles.ToString("F2"), print_font_det).Width

@@ -76,6 +76,12 @@ Public Class BattTests
         Assert.Equal(104.13D, Decimal.Parse(batt.t_Max_out_Speed.Text))
         ' The Ke value is printed under its own caption, cut short at the sheet's edge.
         Assert.Contains("V/krpm" & vbLf & "200.00" & vbLf & "Motor K", Ui.Printed(batt.PrintDoc))
+        ' So are the induction motor's speed, frequency, voltage and poles.
+        batt.Op_IM.Checked = True
+        Dim induction As String = Ui.Printed(batt.PrintDoc)
+        Assert.Contains("rpm" & vbLf & "1450.00" & vbLf & "Motor r" & vbLf & "Hz" & vbLf & "50.00" & vbLf & "Motor Ra" & vbLf & "V" & vbLf & "400.00" & vbLf & "Motor ra", induction)
+        Assert.Contains("4.00" & vbLf & "Motor num", induction)
+        batt.Op_IM.Checked = False
 
         batt.rb_DC_voltage.Checked = True
         batt.ch_sizing.Checked = False
@@ -85,6 +91,8 @@ Public Class BattTests
         Assert.Equal(47.34D, Decimal.Parse(batt.t_min_AC.Text))
         Assert.Equal(70.47D, Decimal.Parse(batt.t_min_DC.Text))
         Assert.Equal(9.9D, Decimal.Parse(batt.t_Max_out_Freq.Text))
+        batt.Op_IM.Checked = True
+        Assert.Contains("rpm" & vbLf & "1450.00" & vbLf & "Motor r" & vbLf & "Hz", Ui.Printed(batt.PrintDoc))
     End Sub
 
     <Fact>
